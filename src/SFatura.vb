@@ -34,7 +34,7 @@ Public Class SFatura
 
 
     ''' <summary>
-    ''' Builds a client for the fixed endpoint with the integrator user name and password from the
+    ''' Builds a client for the configured endpoint with the integrator user name and password from the
     ''' parameters, and stores it in kullanici. No service call is made here.
     ''' </summary>
     Public Function Login() As SFaturaGartevia.IntegrationClient
@@ -42,7 +42,7 @@ Public Class SFatura
         Try
 
             Dim yapi As New SFaturaGartevia.IntegrationClient
-            yapi.Endpoint.Address = New EndpointAddress("https://efatura-test.gartevia.com.tr/Services/Integration")
+            yapi.Endpoint.Address = New EndpointAddress(ObredexCommon.Obredex.Params.ParamList.EFatura.GEFaturaEntegratorAdres)
             yapi.ClientCredentials.UserName.UserName = ObredexCommon.Obredex.Params.ParamList.EFatura.GEFaturaEntegratorKullanici
             yapi.ClientCredentials.UserName.Password = ObredexCommon.Obredex.Params.ParamList.EFatura.GEFaturaEntegratorSifre
 
@@ -459,101 +459,101 @@ Public Class SFatura
                 For j = 0 To dt.Rows.Count - 1
 
                     Dim hareketitem As New ModelFaturaGrup.FATHAR
-                    hareketitem.FATHARACIKLAMA = dt(j)("FATHARACIKLAMA").ToString
-                    hareketitem.FATHARTAR = CDate(dt(j)("FATHARTAR").ToString)
-                    hareketitem.FATHARREFNO = CInt(dt(j)("FATHARREFNO").ToString)
-                    hareketitem.FATHARTIPI = CInt(dt(j)("FATHARTIPI").ToString)
-                    hareketitem.FATHARGCFLAG = CInt(dt(j)("FATHARGCFLAG").ToString)
+                    hareketitem.FATHARACIKLAMA = dt.Rows(j)("FATHARACIKLAMA").ToString
+                    hareketitem.FATHARTAR = CDate(dt.Rows(j)("FATHARTAR").ToString)
+                    hareketitem.FATHARREFNO = CInt(dt.Rows(j)("FATHARREFNO").ToString)
+                    hareketitem.FATHARTIPI = CInt(dt.Rows(j)("FATHARTIPI").ToString)
+                    hareketitem.FATHARGCFLAG = CInt(dt.Rows(j)("FATHARGCFLAG").ToString)
                     hareketitem.FATHARKAYONC = 1
                     hareketitem.FATHARIPTALFLAG = 0
-                    hareketitem.FATHARKAYNAK = CInt(dt(j)("FATHARKAYNAK").ToString)
-                    hareketitem.FATHARIADE = CInt(dt(j)("FATHARIADE").ToString)
-                    hareketitem.FATHARCARKOD = dt(j)("FATHARCARKOD").ToString
-                    hareketitem.FATHARSIRANO = CInt(dt(j)("FATHARSIRANO").ToString)
-                    hareketitem.FATHARKODTIP = CInt(dt(j)("FATHARKODTIP").ToString)
-                    hareketitem.FATHARSTKKOD = dt(j)("FATHARSTKKOD").ToString
-                    hareketitem.FATHARSTKCINS = dt(j)("FATHARSTKCINS").ToString
-                    hareketitem.FATHARSTKBRM = MEIsl.BirimDonusum(dt(j)("FATHARSTKBRM").ToString, Enums.Eta.BirimTip.TNU)
-                    hareketitem.FATHARDEPOKOD = dt(j)("FATHARDEPOKOD").ToString
-                    hareketitem.FATHARBARKOD = dt(j)("FATHARBARKOD").ToString
-                    hareketitem.FATHAROZDESKOD = dt(j)("FATHAROZDESKOD").ToString
-                    hareketitem.FATHARBENZERKOD = dt(j)("FATHARBENZERKOD").ToString
-                    hareketitem.FATHARFIYTIP = CInt(If(dt(j)("FATHARFIYTIP").ToString <> "", dt(j)("FATHARFIYTIP").ToString, 0))
-                    hareketitem.FATHARFIYAT = CDec(dt(j)("FATHARFIYAT").ToString)
-                    hareketitem.FATHARTUTAR = CDec(dt(j)("FATHARTUTAR").ToString)
-                    hareketitem.FATHARDOVKOD = MEIsl.DovizDonusum(dt(j)("FATHARDOVKOD").ToString, Enums.Eta.BirimTip.TNU)
-                    hareketitem.FATHARDOVTUR = dt(j)("FATHARDOVTUR").ToString
+                    hareketitem.FATHARKAYNAK = CInt(dt.Rows(j)("FATHARKAYNAK").ToString)
+                    hareketitem.FATHARIADE = CInt(dt.Rows(j)("FATHARIADE").ToString)
+                    hareketitem.FATHARCARKOD = dt.Rows(j)("FATHARCARKOD").ToString
+                    hareketitem.FATHARSIRANO = CInt(dt.Rows(j)("FATHARSIRANO").ToString)
+                    hareketitem.FATHARKODTIP = CInt(dt.Rows(j)("FATHARKODTIP").ToString)
+                    hareketitem.FATHARSTKKOD = dt.Rows(j)("FATHARSTKKOD").ToString
+                    hareketitem.FATHARSTKCINS = dt.Rows(j)("FATHARSTKCINS").ToString
+                    hareketitem.FATHARSTKBRM = MEIsl.BirimDonusum(dt.Rows(j)("FATHARSTKBRM").ToString, Enums.Eta.BirimTip.TNU)
+                    hareketitem.FATHARDEPOKOD = dt.Rows(j)("FATHARDEPOKOD").ToString
+                    hareketitem.FATHARBARKOD = dt.Rows(j)("FATHARBARKOD").ToString
+                    hareketitem.FATHAROZDESKOD = dt.Rows(j)("FATHAROZDESKOD").ToString
+                    hareketitem.FATHARBENZERKOD = dt.Rows(j)("FATHARBENZERKOD").ToString
+                    hareketitem.FATHARFIYTIP = CInt(If(dt.Rows(j)("FATHARFIYTIP").ToString <> "", dt.Rows(j)("FATHARFIYTIP").ToString, 0))
+                    hareketitem.FATHARFIYAT = CDec(dt.Rows(j)("FATHARFIYAT").ToString)
+                    hareketitem.FATHARTUTAR = CDec(dt.Rows(j)("FATHARTUTAR").ToString)
+                    hareketitem.FATHARDOVKOD = MEIsl.DovizDonusum(dt.Rows(j)("FATHARDOVKOD").ToString, Enums.Eta.BirimTip.TNU)
+                    hareketitem.FATHARDOVTUR = dt.Rows(j)("FATHARDOVTUR").ToString
                     ' "n2" rounds to two decimals and inserts group separators for the current
                     ' culture. For example, 1234.567 becomes "1,234.57" under an English culture
                     ' and "1.234,57" under a Turkish one.
-                    hareketitem.FATHARDOVTUTAR = CDec(dt(j)("FATHARDOVTUTAR")).ToString("n2")
-                    hareketitem.FATHAROZKOD = dt(j)("FATHAROZKOD").ToString
-                    hareketitem.FATHARVADETAR = CDate(dt(j)("FATHARVADETAR").ToString)
-                    hareketitem.FATHARACIKLAMA1 = dt(j)("FATHARACIKLAMA1").ToString
-                    hareketitem.FATHARACIKLAMA2 = dt(j)("FATHARACIKLAMA2").ToString
-                    hareketitem.FATHARACIKLAMA3 = dt(j)("FATHARACIKLAMA3").ToString
-                    hareketitem.FATHARPARTINO = dt(j)("FATHARPARTINO").ToString
-                    hareketitem.FATHARMASMER = dt(j)("FATHARMASMER").ToString
-                    hareketitem.FATHARDIGERIND = CDec(dt(j)("FATHARDIGERIND")).ToString("n2")
-                    hareketitem.FATHARDISKOD = dt(j)("FATHARDISKOD").ToString
-                    hareketitem.FATHARDISTIP = CInt(dt(j)("FATHARDISTIP").ToString)
-                    hareketitem.FATHARDOVFIYAT = CDec(dt(j)("FATHARDOVFIYAT")).ToString("n2")
-                    hareketitem.FATHARDOVKUR = CDec(dt(j)("FATHARDOVKUR")).ToString("n2")
-                    hareketitem.FATHAREBTAGR = CDec(dt(j)("FATHAREBTAGR")).ToString("n2")
-                    hareketitem.FATHAREBTBOY = CDec(dt(j)("FATHAREBTBOY")).ToString("n2")
-                    hareketitem.FATHAREBTEN = CDec(dt(j)("FATHAREBTEN")).ToString("n2")
-                    hareketitem.FATHAREBTHCM = CDec(dt(j)("FATHAREBTHCM")).ToString("n2")
-                    hareketitem.FATHAREBTYUK = CDec(dt(j)("FATHAREBTYUK")).ToString("n2")
-                    hareketitem.FATHAREFATFLAG = CInt(dt(j)("FATHAREFATFLAG").ToString)
-                    hareketitem.FATHARISKGTUT1 = CDec(dt(j)("FATHARISKGTUT1")).ToString("n2")
-                    hareketitem.FATHARISKGTUT2 = CDec(dt(j)("FATHARISKGTUT2")).ToString("n2")
-                    hareketitem.FATHARISKGTUT3 = CDec(dt(j)("FATHARISKGTUT3")).ToString("n2")
-                    hareketitem.FATHARISKGTUT4 = CDec(dt(j)("FATHARISKGTUT4")).ToString("n2")
-                    hareketitem.FATHARISKGTUT5 = CDec(dt(j)("FATHARISKGTUT5")).ToString("n2")
-                    hareketitem.FATHARISKYTUT1 = CDec(dt(j)("FATHARISKYTUT1")).ToString("n2")
-                    hareketitem.FATHARISKYTUT2 = CDec(dt(j)("FATHARISKYTUT2")).ToString("n2")
-                    hareketitem.FATHARISKYTUT4 = CDec(dt(j)("FATHARISKYTUT4")).ToString("n2")
-                    hareketitem.FATHARISKYTUT3 = CDec(dt(j)("FATHARISKYTUT3")).ToString("n2")
-                    hareketitem.FATHARISKYTUT5 = CDec(dt(j)("FATHARISKYTUT5")).ToString("n2")
-                    hareketitem.FATHARISKYUZ1 = CDec(dt(j)("FATHARISKYUZ1")).ToString("n2")
-                    hareketitem.FATHARISKYUZ2 = CDec(dt(j)("FATHARISKYUZ2")).ToString("n2")
-                    hareketitem.FATHARISKYUZ3 = CDec(dt(j)("FATHARISKYUZ3")).ToString("n2")
-                    hareketitem.FATHARISKYUZ4 = CDec(dt(j)("FATHARISKYUZ4")).ToString("n2")
-                    hareketitem.FATHARISKYUZ5 = CDec(dt(j)("FATHARISKYUZ5")).ToString("n2")
-                    hareketitem.FATHARKDVMATRAH = CDec(dt(j)("FATHARKDVMATRAH")).ToString("n2")
-                    hareketitem.FATHARKDVTUTAR = CDec(dt(j)("FATHARKDVTUTAR")).ToString("n2")
-                    hareketitem.FATHARMALIYET = CDec(dt(j)("FATHARMALIYET")).ToString("n2")
-                    hareketitem.FATHARKDVYUZ = CDec(dt(j)("FATHARKDVYUZ")).ToString("n2")
+                    hareketitem.FATHARDOVTUTAR = CDec(dt.Rows(j)("FATHARDOVTUTAR")).ToString("n2")
+                    hareketitem.FATHAROZKOD = dt.Rows(j)("FATHAROZKOD").ToString
+                    hareketitem.FATHARVADETAR = CDate(dt.Rows(j)("FATHARVADETAR").ToString)
+                    hareketitem.FATHARACIKLAMA1 = dt.Rows(j)("FATHARACIKLAMA1").ToString
+                    hareketitem.FATHARACIKLAMA2 = dt.Rows(j)("FATHARACIKLAMA2").ToString
+                    hareketitem.FATHARACIKLAMA3 = dt.Rows(j)("FATHARACIKLAMA3").ToString
+                    hareketitem.FATHARPARTINO = dt.Rows(j)("FATHARPARTINO").ToString
+                    hareketitem.FATHARMASMER = dt.Rows(j)("FATHARMASMER").ToString
+                    hareketitem.FATHARDIGERIND = CDec(dt.Rows(j)("FATHARDIGERIND")).ToString("n2")
+                    hareketitem.FATHARDISKOD = dt.Rows(j)("FATHARDISKOD").ToString
+                    hareketitem.FATHARDISTIP = CInt(dt.Rows(j)("FATHARDISTIP").ToString)
+                    hareketitem.FATHARDOVFIYAT = CDec(dt.Rows(j)("FATHARDOVFIYAT")).ToString("n2")
+                    hareketitem.FATHARDOVKUR = CDec(dt.Rows(j)("FATHARDOVKUR")).ToString("n2")
+                    hareketitem.FATHAREBTAGR = CDec(dt.Rows(j)("FATHAREBTAGR")).ToString("n2")
+                    hareketitem.FATHAREBTBOY = CDec(dt.Rows(j)("FATHAREBTBOY")).ToString("n2")
+                    hareketitem.FATHAREBTEN = CDec(dt.Rows(j)("FATHAREBTEN")).ToString("n2")
+                    hareketitem.FATHAREBTHCM = CDec(dt.Rows(j)("FATHAREBTHCM")).ToString("n2")
+                    hareketitem.FATHAREBTYUK = CDec(dt.Rows(j)("FATHAREBTYUK")).ToString("n2")
+                    hareketitem.FATHAREFATFLAG = CInt(dt.Rows(j)("FATHAREFATFLAG").ToString)
+                    hareketitem.FATHARISKGTUT1 = CDec(dt.Rows(j)("FATHARISKGTUT1")).ToString("n2")
+                    hareketitem.FATHARISKGTUT2 = CDec(dt.Rows(j)("FATHARISKGTUT2")).ToString("n2")
+                    hareketitem.FATHARISKGTUT3 = CDec(dt.Rows(j)("FATHARISKGTUT3")).ToString("n2")
+                    hareketitem.FATHARISKGTUT4 = CDec(dt.Rows(j)("FATHARISKGTUT4")).ToString("n2")
+                    hareketitem.FATHARISKGTUT5 = CDec(dt.Rows(j)("FATHARISKGTUT5")).ToString("n2")
+                    hareketitem.FATHARISKYTUT1 = CDec(dt.Rows(j)("FATHARISKYTUT1")).ToString("n2")
+                    hareketitem.FATHARISKYTUT2 = CDec(dt.Rows(j)("FATHARISKYTUT2")).ToString("n2")
+                    hareketitem.FATHARISKYTUT4 = CDec(dt.Rows(j)("FATHARISKYTUT4")).ToString("n2")
+                    hareketitem.FATHARISKYTUT3 = CDec(dt.Rows(j)("FATHARISKYTUT3")).ToString("n2")
+                    hareketitem.FATHARISKYTUT5 = CDec(dt.Rows(j)("FATHARISKYTUT5")).ToString("n2")
+                    hareketitem.FATHARISKYUZ1 = CDec(dt.Rows(j)("FATHARISKYUZ1")).ToString("n2")
+                    hareketitem.FATHARISKYUZ2 = CDec(dt.Rows(j)("FATHARISKYUZ2")).ToString("n2")
+                    hareketitem.FATHARISKYUZ3 = CDec(dt.Rows(j)("FATHARISKYUZ3")).ToString("n2")
+                    hareketitem.FATHARISKYUZ4 = CDec(dt.Rows(j)("FATHARISKYUZ4")).ToString("n2")
+                    hareketitem.FATHARISKYUZ5 = CDec(dt.Rows(j)("FATHARISKYUZ5")).ToString("n2")
+                    hareketitem.FATHARKDVMATRAH = CDec(dt.Rows(j)("FATHARKDVMATRAH")).ToString("n2")
+                    hareketitem.FATHARKDVTUTAR = CDec(dt.Rows(j)("FATHARKDVTUTAR")).ToString("n2")
+                    hareketitem.FATHARMALIYET = CDec(dt.Rows(j)("FATHARMALIYET")).ToString("n2")
+                    hareketitem.FATHARKDVYUZ = CDec(dt.Rows(j)("FATHARKDVYUZ")).ToString("n2")
                     ' Quantities go through CInt, which rounds to the nearest whole number with
                     ' ties to even. For example, 2.5 becomes 2 and 3.5 becomes 4.
-                    hareketitem.FATHARMIKTAR = CInt(dt(j)("FATHARMIKTAR").ToString)
-                    hareketitem.FATHARMIKTAR2 = CInt(dt(j)("FATHARMIKTAR2").ToString)
-                    hareketitem.FATHARMIKTAR3 = CInt(dt(j)("FATHARMIKTAR3").ToString)
-                    hareketitem.FATHARMIKTAR4 = CInt(dt(j)("FATHARMIKTAR4").ToString)
-                    hareketitem.FATHARMIKTAR5 = CInt(dt(j)("FATHARMIKTAR5").ToString)
-                    hareketitem.FATHARMUHKOD = dt(j)("FATHARMUHKOD").ToString
+                    hareketitem.FATHARMIKTAR = CInt(dt.Rows(j)("FATHARMIKTAR").ToString)
+                    hareketitem.FATHARMIKTAR2 = CInt(dt.Rows(j)("FATHARMIKTAR2").ToString)
+                    hareketitem.FATHARMIKTAR3 = CInt(dt.Rows(j)("FATHARMIKTAR3").ToString)
+                    hareketitem.FATHARMIKTAR4 = CInt(dt.Rows(j)("FATHARMIKTAR4").ToString)
+                    hareketitem.FATHARMIKTAR5 = CInt(dt.Rows(j)("FATHARMIKTAR5").ToString)
+                    hareketitem.FATHARMUHKOD = dt.Rows(j)("FATHARMUHKOD").ToString
                     hareketitem.FATHARMUHYANIND = 0
                     hareketitem.FATHARMUHYANMAS = 0
-                    hareketitem.FATHARNETFIYAT = CDec(dt(j)("FATHARNETFIYAT")).ToString("n2")
-                    hareketitem.FATHARNETTUTAR = CDec(dt(j)("FATHARNETTUTAR")).ToString("n2")
-                    hareketitem.FATHARODEMEKOD = dt(j)("FATHARODEMEKOD").ToString
-                    hareketitem.FATHAROTVFIYAT = CDec(dt(j)("FATHAROTVFIYAT")).ToString("n2")
-                    hareketitem.FATHAROTVMATRAH = CDec(dt(j)("FATHAROTVMATRAH")).ToString("n2")
-                    hareketitem.FATHAROTVORAN = CDec(dt(j)("FATHAROTVORAN")).ToString("n2")
-                    hareketitem.FATHAROTVTUTAR = CDec(dt(j)("FATHAROTVTUTAR")).ToString("n2")
-                    hareketitem.FATHAROTVVERKOD = dt(j)("FATHAROTVVERKOD").ToString
-                    hareketitem.FATHARRB1 = CInt(dt(j)("FATHARRB1").ToString)
-                    hareketitem.FATHARRB2 = CInt(dt(j)("FATHARRB2").ToString)
-                    hareketitem.FATHARRB3 = CInt(dt(j)("FATHARRB3").ToString)
-                    hareketitem.FATHARRB4 = CInt(dt(j)("FATHARRB4").ToString)
-                    hareketitem.FATHARRB5 = CInt(dt(j)("FATHARRB5").ToString)
-                    hareketitem.FATHARSATKOD = dt(j)("FATHARSATKOD").ToString
-                    hareketitem.FATHARSERINO1 = dt(j)("FATHARSERINO1").ToString
-                    hareketitem.FATHARSERINO2 = dt(j)("FATHARSERINO2").ToString
-                    hareketitem.FATHARTOPLAMIND = CDec(dt(j)("FATHARTOPLAMIND")).ToString("n2")
-                    hareketitem.FATHARTOPLAMMAS = CDec(dt(j)("FATHARTOPLAMMAS")).ToString("n2")
-                    hareketitem.FATHARTOPLAMTUT = CDec(dt(j)("FATHARTOPLAMTUT")).ToString("n2")
-                    hareketitem.FATHARTOPOTV = CDec(dt(j)("FATHARTOPOTV")).ToString("n2")
+                    hareketitem.FATHARNETFIYAT = CDec(dt.Rows(j)("FATHARNETFIYAT")).ToString("n2")
+                    hareketitem.FATHARNETTUTAR = CDec(dt.Rows(j)("FATHARNETTUTAR")).ToString("n2")
+                    hareketitem.FATHARODEMEKOD = dt.Rows(j)("FATHARODEMEKOD").ToString
+                    hareketitem.FATHAROTVFIYAT = CDec(dt.Rows(j)("FATHAROTVFIYAT")).ToString("n2")
+                    hareketitem.FATHAROTVMATRAH = CDec(dt.Rows(j)("FATHAROTVMATRAH")).ToString("n2")
+                    hareketitem.FATHAROTVORAN = CDec(dt.Rows(j)("FATHAROTVORAN")).ToString("n2")
+                    hareketitem.FATHAROTVTUTAR = CDec(dt.Rows(j)("FATHAROTVTUTAR")).ToString("n2")
+                    hareketitem.FATHAROTVVERKOD = dt.Rows(j)("FATHAROTVVERKOD").ToString
+                    hareketitem.FATHARRB1 = CInt(dt.Rows(j)("FATHARRB1").ToString)
+                    hareketitem.FATHARRB2 = CInt(dt.Rows(j)("FATHARRB2").ToString)
+                    hareketitem.FATHARRB3 = CInt(dt.Rows(j)("FATHARRB3").ToString)
+                    hareketitem.FATHARRB4 = CInt(dt.Rows(j)("FATHARRB4").ToString)
+                    hareketitem.FATHARRB5 = CInt(dt.Rows(j)("FATHARRB5").ToString)
+                    hareketitem.FATHARSATKOD = dt.Rows(j)("FATHARSATKOD").ToString
+                    hareketitem.FATHARSERINO1 = dt.Rows(j)("FATHARSERINO1").ToString
+                    hareketitem.FATHARSERINO2 = dt.Rows(j)("FATHARSERINO2").ToString
+                    hareketitem.FATHARTOPLAMIND = CDec(dt.Rows(j)("FATHARTOPLAMIND")).ToString("n2")
+                    hareketitem.FATHARTOPLAMMAS = CDec(dt.Rows(j)("FATHARTOPLAMMAS")).ToString("n2")
+                    hareketitem.FATHARTOPLAMTUT = CDec(dt.Rows(j)("FATHARTOPLAMTUT")).ToString("n2")
+                    hareketitem.FATHARTOPOTV = CDec(dt.Rows(j)("FATHARTOPOTV")).ToString("n2")
 
                     hareket.Add(hareketitem)
                 Next
@@ -566,97 +566,97 @@ Public Class SFatura
                 ' FATHAREKET never set. If several rows match, the last one wins.
                 For j = 0 To dt.Rows.Count - 1
 
-                    fatmodel.FATFISREFNO = CInt(dt(j)("FATFISREFNO").ToString)
-                    fatmodel.FATFISTAR = CDate(dt(j)("FATFISTAR").ToString)
-                    fatmodel.FATFISACIKLAMA1 = dt(j)("FATFISACIKLAMA1").ToString
-                    fatmodel.FATFISACIKLAMA2 = dt(j)("FATFISACIKLAMA2").ToString
-                    fatmodel.FATFISACIKLAMA3 = dt(j)("FATFISACIKLAMA3").ToString
-                    fatmodel.FATFISADRES1 = dt(j)("FATFISADRES1").ToString
-                    fatmodel.FATFISADRES2 = dt(j)("FATFISADRES2").ToString
-                    fatmodel.FATFISADRES3 = dt(j)("FATFISADRES3").ToString
-                    fatmodel.FATFISADRESNO = CInt(dt(j)("FATFISADRESNO").ToString)
-                    fatmodel.FATFISANADEPO = dt(j)("FATFISANADEPO").ToString
-                    fatmodel.FATFISCARKOD = dt(j)("FATFISCARKOD").ToString
-                    fatmodel.FATFISCARUNVAN = dt(j)("FATFISCARUNVAN").ToString
-                    fatmodel.FATFISEVRAKNO1 = dt(j)("FATFISEVRAKNO1").ToString
-                    fatmodel.FATFISEVRAKNO2 = dt(j)("FATFISEVRAKNO2").ToString
-                    fatmodel.FATFISEVRAKNO3 = dt(j)("FATFISEVRAKNO3").ToString
-                    fatmodel.FATFISIL = dt(j)("FATFISIL").ToString
-                    fatmodel.FATFISILCE = dt(j)("FATFISILCE").ToString
-                    fatmodel.FATFISHAZKOD = dt(j)("FATFISHAZKOD").ToString
-                    fatmodel.FATFISKONTKOD = dt(j)("FATFISKONTKOD").ToString
-                    fatmodel.FATFISHAZNOT = dt(j)("FATFISHAZNOT").ToString
-                    fatmodel.FATFISKONTNOT = dt(j)("FATFISKONTNOT").ToString
-                    fatmodel.FATFISIRSNO = dt(j)("FATFISIRSNO").ToString
-                    fatmodel.FATFISMASMER = dt(j)("FATFISMASMER").ToString
-                    fatmodel.FATFISISYKOD = dt(j)("FATFISISYKOD").ToString
-                    fatmodel.FATFISONAYKOD = dt(j)("FATFISONAYKOD").ToString
-                    fatmodel.FATFISOZKOD1 = dt(j)("FATFISOZKOD1").ToString
-                    fatmodel.FATFISOZKOD2 = dt(j)("FATFISOZKOD2").ToString
-                    fatmodel.FATFISOZKOD3 = dt(j)("FATFISOZKOD3").ToString
-                    fatmodel.FATFISPARTIKOD = dt(j)("FATFISPARTIKOD").ToString
-                    fatmodel.FATFISONAYNOT = dt(j)("FATFISONAYNOT").ToString
-                    fatmodel.FATFISVERHESNO = dt(j)("FATFISVERHESNO").ToString
-                    fatmodel.FATFISVERDAIRE = dt(j)("FATFISVERDAIRE").ToString
-                    fatmodel.FATFISTIPI = CInt(dt(j)("FATFISTIPI").ToString)
-                    fatmodel.FATFISULKE = dt(j)("FATFISULKE").ToString
-                    fatmodel.FATFISTCKIMLIKNO = dt(j)("FATFISTCKIMLIKNO").ToString
-                    fatmodel.FATFISPOSTAKOD = dt(j)("FATFISPOSTAKOD").ToString
-                    fatmodel.FATFISVADETAR = CDate(dt(j)("FATFISVADETAR").ToString)
+                    fatmodel.FATFISREFNO = CInt(dt.Rows(j)("FATFISREFNO").ToString)
+                    fatmodel.FATFISTAR = CDate(dt.Rows(j)("FATFISTAR").ToString)
+                    fatmodel.FATFISACIKLAMA1 = dt.Rows(j)("FATFISACIKLAMA1").ToString
+                    fatmodel.FATFISACIKLAMA2 = dt.Rows(j)("FATFISACIKLAMA2").ToString
+                    fatmodel.FATFISACIKLAMA3 = dt.Rows(j)("FATFISACIKLAMA3").ToString
+                    fatmodel.FATFISADRES1 = dt.Rows(j)("FATFISADRES1").ToString
+                    fatmodel.FATFISADRES2 = dt.Rows(j)("FATFISADRES2").ToString
+                    fatmodel.FATFISADRES3 = dt.Rows(j)("FATFISADRES3").ToString
+                    fatmodel.FATFISADRESNO = CInt(dt.Rows(j)("FATFISADRESNO").ToString)
+                    fatmodel.FATFISANADEPO = dt.Rows(j)("FATFISANADEPO").ToString
+                    fatmodel.FATFISCARKOD = dt.Rows(j)("FATFISCARKOD").ToString
+                    fatmodel.FATFISCARUNVAN = dt.Rows(j)("FATFISCARUNVAN").ToString
+                    fatmodel.FATFISEVRAKNO1 = dt.Rows(j)("FATFISEVRAKNO1").ToString
+                    fatmodel.FATFISEVRAKNO2 = dt.Rows(j)("FATFISEVRAKNO2").ToString
+                    fatmodel.FATFISEVRAKNO3 = dt.Rows(j)("FATFISEVRAKNO3").ToString
+                    fatmodel.FATFISIL = dt.Rows(j)("FATFISIL").ToString
+                    fatmodel.FATFISILCE = dt.Rows(j)("FATFISILCE").ToString
+                    fatmodel.FATFISHAZKOD = dt.Rows(j)("FATFISHAZKOD").ToString
+                    fatmodel.FATFISKONTKOD = dt.Rows(j)("FATFISKONTKOD").ToString
+                    fatmodel.FATFISHAZNOT = dt.Rows(j)("FATFISHAZNOT").ToString
+                    fatmodel.FATFISKONTNOT = dt.Rows(j)("FATFISKONTNOT").ToString
+                    fatmodel.FATFISIRSNO = dt.Rows(j)("FATFISIRSNO").ToString
+                    fatmodel.FATFISMASMER = dt.Rows(j)("FATFISMASMER").ToString
+                    fatmodel.FATFISISYKOD = dt.Rows(j)("FATFISISYKOD").ToString
+                    fatmodel.FATFISONAYKOD = dt.Rows(j)("FATFISONAYKOD").ToString
+                    fatmodel.FATFISOZKOD1 = dt.Rows(j)("FATFISOZKOD1").ToString
+                    fatmodel.FATFISOZKOD2 = dt.Rows(j)("FATFISOZKOD2").ToString
+                    fatmodel.FATFISOZKOD3 = dt.Rows(j)("FATFISOZKOD3").ToString
+                    fatmodel.FATFISPARTIKOD = dt.Rows(j)("FATFISPARTIKOD").ToString
+                    fatmodel.FATFISONAYNOT = dt.Rows(j)("FATFISONAYNOT").ToString
+                    fatmodel.FATFISVERHESNO = dt.Rows(j)("FATFISVERHESNO").ToString
+                    fatmodel.FATFISVERDAIRE = dt.Rows(j)("FATFISVERDAIRE").ToString
+                    fatmodel.FATFISTIPI = CInt(dt.Rows(j)("FATFISTIPI").ToString)
+                    fatmodel.FATFISULKE = dt.Rows(j)("FATFISULKE").ToString
+                    fatmodel.FATFISTCKIMLIKNO = dt.Rows(j)("FATFISTCKIMLIKNO").ToString
+                    fatmodel.FATFISPOSTAKOD = dt.Rows(j)("FATFISPOSTAKOD").ToString
+                    fatmodel.FATFISVADETAR = CDate(dt.Rows(j)("FATFISVADETAR").ToString)
                     fatmodel.FATFISSEVNO = ObredexCommon.Islemler.KulSevNo
-                    fatmodel.FATFISDOVKOD = If(dt(j)("FATFISDOVKOD").ToString = "", "TRY", MEIsl.DovizDonusum(dt(j)("FATFISDOVKOD").ToString, Enums.Eta.BirimTip.TNU))
-                    fatmodel.FATFISDOVKUR = CDec(dt(j)("FATFISDOVKUR")).ToString("n2")
-                    fatmodel.FATFISIRSTAR = CDate(dt(j)("FATFISIRSTAR").ToString)
-                    fatmodel.FATFISSATKOD = dt(j)("FATFISSATKOD").ToString
-                    fatmodel.FATFISHAZTAR = CDate(dt(j)("FATFISHAZTAR").ToString)
-                    fatmodel.FATFISSTKREFNO = CInt(dt(j)("FATFISSTKREFNO").ToString)
-                    fatmodel.FATFISCARREFNO = CInt(dt(j)("FATFISCARREFNO").ToString)
-                    fatmodel.FATFISARATOPLAM = CDec(dt(j)("FATFISARATOPLAM")).ToString("n2")
-                    fatmodel.FATFISBRUTTOPLAM = CDec(dt(j)("FATFISBRUTTOPLAM")).ToString("n2")
-                    fatmodel.FATFISBASFLAG = CInt(dt(j)("FATFISBASFLAG").ToString)
+                    fatmodel.FATFISDOVKOD = If(dt.Rows(j)("FATFISDOVKOD").ToString = "", "TRY", MEIsl.DovizDonusum(dt.Rows(j)("FATFISDOVKOD").ToString, Enums.Eta.BirimTip.TNU))
+                    fatmodel.FATFISDOVKUR = CDec(dt.Rows(j)("FATFISDOVKUR")).ToString("n2")
+                    fatmodel.FATFISIRSTAR = CDate(dt.Rows(j)("FATFISIRSTAR").ToString)
+                    fatmodel.FATFISSATKOD = dt.Rows(j)("FATFISSATKOD").ToString
+                    fatmodel.FATFISHAZTAR = CDate(dt.Rows(j)("FATFISHAZTAR").ToString)
+                    fatmodel.FATFISSTKREFNO = CInt(dt.Rows(j)("FATFISSTKREFNO").ToString)
+                    fatmodel.FATFISCARREFNO = CInt(dt.Rows(j)("FATFISCARREFNO").ToString)
+                    fatmodel.FATFISARATOPLAM = CDec(dt.Rows(j)("FATFISARATOPLAM")).ToString("n2")
+                    fatmodel.FATFISBRUTTOPLAM = CDec(dt.Rows(j)("FATFISBRUTTOPLAM")).ToString("n2")
+                    fatmodel.FATFISBASFLAG = CInt(dt.Rows(j)("FATFISBASFLAG").ToString)
                     fatmodel.FATFISDEPOFLAG = 0
-                    fatmodel.FATFISDISKOD = dt(j)("FATFISDISKOD").ToString
-                    fatmodel.FATFISDISTIP = CInt(dt(j)("FATFISDISTIP").ToString)
-                    fatmodel.FATFISDOVTAR = CDate(dt(j)("FATFISDOVTAR").ToString)
-                    fatmodel.FATFISDOVTUR = dt(j)("FATFISDOVTUR").ToString
-                    fatmodel.FATFISGCFLAG = CInt(dt(j)("FATFISGCFLAG").ToString)
-                    fatmodel.FATFISGENDOVTOP = CDec(dt(j)("FATFISGENDOVTOP")).ToString("n2")
-                    fatmodel.FATFISGENINDTOP = CDec(dt(j)("FATFISGENINDTOP")).ToString("n2")
-                    fatmodel.FATFISGENTOPLAM = CDec(dt(j)("FATFISGENTOPLAM")).ToString("n2")
-                    fatmodel.FATFISIADEFLAG = CInt(dt(j)("FATFISIADEFLAG").ToString)
+                    fatmodel.FATFISDISKOD = dt.Rows(j)("FATFISDISKOD").ToString
+                    fatmodel.FATFISDISTIP = CInt(dt.Rows(j)("FATFISDISTIP").ToString)
+                    fatmodel.FATFISDOVTAR = CDate(dt.Rows(j)("FATFISDOVTAR").ToString)
+                    fatmodel.FATFISDOVTUR = dt.Rows(j)("FATFISDOVTUR").ToString
+                    fatmodel.FATFISGCFLAG = CInt(dt.Rows(j)("FATFISGCFLAG").ToString)
+                    fatmodel.FATFISGENDOVTOP = CDec(dt.Rows(j)("FATFISGENDOVTOP")).ToString("n2")
+                    fatmodel.FATFISGENINDTOP = CDec(dt.Rows(j)("FATFISGENINDTOP")).ToString("n2")
+                    fatmodel.FATFISGENTOPLAM = CDec(dt.Rows(j)("FATFISGENTOPLAM")).ToString("n2")
+                    fatmodel.FATFISIADEFLAG = CInt(dt.Rows(j)("FATFISIADEFLAG").ToString)
                     fatmodel.FATFISIPTALFLAG = 0
-                    fatmodel.FATFISKALINDTTOP = CDec(dt(j)("FATFISKALINDTTOP")).ToString("n2")
-                    fatmodel.FATFISKAYNAK = CInt(dt(j)("FATFISKAYNAK").ToString)
-                    fatmodel.FATFISKAYONC = CInt(dt(j)("FATFISKAYONC").ToString)
-                    fatmodel.FATFISKAPFLAG = CInt(dt(j)("FATFISKAPFLAG").ToString)
-                    fatmodel.FATFISKDVMATRAHI = CDec(dt(j)("FATFISKDVMATRAHI")).ToString("n2")
-                    fatmodel.FATFISKDVALTIEKTOP = CDec(dt(j)("FATFISKDVALTIEKTOP")).ToString("n2")
-                    fatmodel.FATFISKDVALTIINDTOP = CDec(dt(j)("FATFISKDVALTIINDTOP")).ToString("n2")
-                    fatmodel.FATFISKDVDAHILFLAG = CInt(dt(j)("FATFISKDVDAHILFLAG").ToString)
-                    fatmodel.FATFISKDVORANI = CDec(dt(j)("FATFISKDVORANI")).ToString("n2")
-                    fatmodel.FATFISKDVTUTARI = CDec(dt(j)("FATFISKDVTUTARI")).ToString("n2")
-                    fatmodel.FATFISKDVVADETAR = CDate(dt(j)("FATFISKDVVADETAR").ToString)
-                    fatmodel.FATFISKONTTAR = CDate(dt(j)("FATFISKONTTAR").ToString)
-                    fatmodel.FATFISODEMEKOD = dt(j)("FATFISODEMEKOD").ToString
-                    fatmodel.FATFISOTVFLAG = CInt(dt(j)("FATFISOTVFLAG").ToString)
+                    fatmodel.FATFISKALINDTTOP = CDec(dt.Rows(j)("FATFISKALINDTTOP")).ToString("n2")
+                    fatmodel.FATFISKAYNAK = CInt(dt.Rows(j)("FATFISKAYNAK").ToString)
+                    fatmodel.FATFISKAYONC = CInt(dt.Rows(j)("FATFISKAYONC").ToString)
+                    fatmodel.FATFISKAPFLAG = CInt(dt.Rows(j)("FATFISKAPFLAG").ToString)
+                    fatmodel.FATFISKDVMATRAHI = CDec(dt.Rows(j)("FATFISKDVMATRAHI")).ToString("n2")
+                    fatmodel.FATFISKDVALTIEKTOP = CDec(dt.Rows(j)("FATFISKDVALTIEKTOP")).ToString("n2")
+                    fatmodel.FATFISKDVALTIINDTOP = CDec(dt.Rows(j)("FATFISKDVALTIINDTOP")).ToString("n2")
+                    fatmodel.FATFISKDVDAHILFLAG = CInt(dt.Rows(j)("FATFISKDVDAHILFLAG").ToString)
+                    fatmodel.FATFISKDVORANI = CDec(dt.Rows(j)("FATFISKDVORANI")).ToString("n2")
+                    fatmodel.FATFISKDVTUTARI = CDec(dt.Rows(j)("FATFISKDVTUTARI")).ToString("n2")
+                    fatmodel.FATFISKDVVADETAR = CDate(dt.Rows(j)("FATFISKDVVADETAR").ToString)
+                    fatmodel.FATFISKONTTAR = CDate(dt.Rows(j)("FATFISKONTTAR").ToString)
+                    fatmodel.FATFISODEMEKOD = dt.Rows(j)("FATFISODEMEKOD").ToString
+                    fatmodel.FATFISOTVFLAG = CInt(dt.Rows(j)("FATFISOTVFLAG").ToString)
                     ' The time is stored as "HH:mm" or as an empty string. FaturaOlustur sends
                     ' IssueTime only when it is not empty.
-                    fatmodel.FATFISSAAT = If(dt(j)("FATFISSAAT").ToString <> "", CDate(dt(j)("FATFISSAAT").ToString).ToString("HH:mm"), "")
-                    fatmodel.FATFISSATINDTOP = CDec(dt(j)("FATFISSATINDTOP")).ToString("n2")
-                    fatmodel.FATFISMALTOP = CDec(dt(j)("FATFISMALTOP")).ToString("n2")
-                    fatmodel.FATFISONAYTAR = CDate(dt(j)("FATFISONAYTAR").ToString)
-                    fatmodel.FATFISOTVKDVBLOKAJ = CInt(dt(j)("FATFISOTVKDVBLOKAJ").ToString)
-                    fatmodel.FATFISSATMASTOP = CDec(dt(j)("FATFISSATMASTOP")).ToString("n2")
-                    fatmodel.FATFISTOPOTV = CDec(dt(j)("FATFISTOPOTV")).ToString("n2")
-                    fatmodel.FATFISTEVKIFATFLAG = CInt(dt(j)("FATFISTEVKIFATFLAG").ToString)
-                    fatmodel.FATFISTEVNO = CInt(dt(j)("FATFISTEVNO").ToString)
-                    fatmodel.FATFISTEVORAN = CDec(dt(j)("FATFISTEVORAN")).ToString("n2")
-                    fatmodel.FATFISTEVTUTAR = CDec(dt(j)("FATFISTEVTUTAR")).ToString("n2")
-                    fatmodel.FATFISTOPOTUT = CDec(dt(j)("FATFISTOPOTUT")).ToString("n2")
+                    fatmodel.FATFISSAAT = If(dt.Rows(j)("FATFISSAAT").ToString <> "", CDate(dt.Rows(j)("FATFISSAAT").ToString).ToString("HH:mm"), "")
+                    fatmodel.FATFISSATINDTOP = CDec(dt.Rows(j)("FATFISSATINDTOP")).ToString("n2")
+                    fatmodel.FATFISMALTOP = CDec(dt.Rows(j)("FATFISMALTOP")).ToString("n2")
+                    fatmodel.FATFISONAYTAR = CDate(dt.Rows(j)("FATFISONAYTAR").ToString)
+                    fatmodel.FATFISOTVKDVBLOKAJ = CInt(dt.Rows(j)("FATFISOTVKDVBLOKAJ").ToString)
+                    fatmodel.FATFISSATMASTOP = CDec(dt.Rows(j)("FATFISSATMASTOP")).ToString("n2")
+                    fatmodel.FATFISTOPOTV = CDec(dt.Rows(j)("FATFISTOPOTV")).ToString("n2")
+                    fatmodel.FATFISTEVKIFATFLAG = CInt(dt.Rows(j)("FATFISTEVKIFATFLAG").ToString)
+                    fatmodel.FATFISTEVNO = CInt(dt.Rows(j)("FATFISTEVNO").ToString)
+                    fatmodel.FATFISTEVORAN = CDec(dt.Rows(j)("FATFISTEVORAN")).ToString("n2")
+                    fatmodel.FATFISTEVTUTAR = CDec(dt.Rows(j)("FATFISTEVTUTAR")).ToString("n2")
+                    fatmodel.FATFISTOPOTUT = CDec(dt.Rows(j)("FATFISTOPOTUT")).ToString("n2")
                     fatmodel.FATFISOZELFIS = 0
-                    fatmodel.FATFISTRNTAR = CDate(dt(j)("FATFISTRNTAR").ToString)
-                    fatmodel.FATFISTRNTIPI = CInt(dt(j)("FATFISTRNTIPI").ToString)
-                    fatmodel.FATFISTRNREFNO = CInt(dt(j)("FATFISTRNREFNO").ToString)
+                    fatmodel.FATFISTRNTAR = CDate(dt.Rows(j)("FATFISTRNTAR").ToString)
+                    fatmodel.FATFISTRNTIPI = CInt(dt.Rows(j)("FATFISTRNTIPI").ToString)
+                    fatmodel.FATFISTRNREFNO = CInt(dt.Rows(j)("FATFISTRNREFNO").ToString)
                     fatmodel.FATFISMUHREFNO = 0
                     fatmodel.FATFISKASKOD = ""
                     fatmodel.FATFISKASREFNO = 0
@@ -668,13 +668,13 @@ Public Class SFatura
                     fatmodel.FATFISEKVERGIILVTOP = 0
                     fatmodel.FATFISEKVERGIINDTOP = 0
                     fatmodel.FATFISEKVERGITOP = 0
-                    fatmodel.FATFISGENINDTOP = CDec(dt(j)("FATFISGENINDTOP")).ToString("n2")
-                    fatmodel.FATFISKDVMATRAHI = CDec(dt(j)("FATFISKDVMATRAHI")).ToString("n2")
-                    fatmodel.FATFISKDVTUTARI = CDec(dt(j)("FATFISKDVTUTARI")).ToString("n2")
-                    fatmodel.FATFISARATOPLAM = CDec(dt(j)("FATFISARATOPLAM")).ToString("n2")
-                    fatmodel.FATFISGENTOPLAM = CDec(dt(j)("FATFISGENTOPLAM")).ToString("n2")
-                    fatmodel.FATFISKALINDYTOP = CDec(dt(j)("FATFISKALINDYTOP")).ToString("n2")
-                    fatmodel.FATFISBRUTTOPLAM = CDec(dt(j)("FATFISBRUTTOPLAM")).ToString("n2")
+                    fatmodel.FATFISGENINDTOP = CDec(dt.Rows(j)("FATFISGENINDTOP")).ToString("n2")
+                    fatmodel.FATFISKDVMATRAHI = CDec(dt.Rows(j)("FATFISKDVMATRAHI")).ToString("n2")
+                    fatmodel.FATFISKDVTUTARI = CDec(dt.Rows(j)("FATFISKDVTUTARI")).ToString("n2")
+                    fatmodel.FATFISARATOPLAM = CDec(dt.Rows(j)("FATFISARATOPLAM")).ToString("n2")
+                    fatmodel.FATFISGENTOPLAM = CDec(dt.Rows(j)("FATFISGENTOPLAM")).ToString("n2")
+                    fatmodel.FATFISKALINDYTOP = CDec(dt.Rows(j)("FATFISKALINDYTOP")).ToString("n2")
+                    fatmodel.FATFISBRUTTOPLAM = CDec(dt.Rows(j)("FATFISBRUTTOPLAM")).ToString("n2")
                     fatmodel.FATHAREKET = hareket
                 Next
                 fatmed.Add(fatmodel)
@@ -1204,7 +1204,7 @@ Public Class SFatura
             ' A separate SOAP service with its own client, built on every call. The integration
             ' client is not used here.
             Dim kontorbasic As New ServiceModel.BasicHttpsBinding()
-            Dim kontoradres As New ServiceModel.EndpointAddress("https://muhasebeservice.merkez.uyumcloud.com/webservice/uyum/InvoiceEntegrationService.asmx")
+            Dim kontoradres As New ServiceModel.EndpointAddress(ObredexCommon.Obredex.Params.ParamList.EFatura.GKontorAdres)
             Dim Kontorkullan As New VelmeVoGartevia.InvoiceEntegrationServiceSoapClient(kontorbasic, kontoradres)
 
             Dim request As New VelmeVoGartevia.ServiceResultOfListOfResultForPrepaidDetailTotal
@@ -1230,7 +1230,7 @@ Public Class SFatura
 
             request = Kontorkullan.GetPrepaidDetailTotalDaily(kontorilet)
 
-            Kont = 0
+            Kont = request.Value.Sum(Function(gun) gun.LoadedQty - gun.UsedQty)
 
             Return Kont
 
