@@ -4,6 +4,8 @@ set -e
 cd "$(dirname "$0")"
 dotnet build BelreZo.sln -v q -nologo
 bash stubs/sertifika.sh
+export KONTOR_DEFTERI="$PWD/tests/kontor-defteri.xml"
+cp stubs/Kontor/kontor.xml "$KONTOR_DEFTERI"
 bash stubs/baslat.sh
 trap 'bash stubs/baslat.sh stop' EXIT
 export MONO_IOMAP=all
