@@ -438,7 +438,7 @@ Namespace VelmeVoGartevia
         End Function
         
         ''' <summary>
-        ''' Also returns a plain String, while GetEntityBalanceForEnYazilim returns a DataTable
+        ''' Also returns a plain String, while GetEntityBalanceForRensaLin returns a DataTable
         ''' result. The two balance calls are not interchangeable.
         ''' </summary>
         Public Function GetEntityBalance(ByVal param As BelreZo.VelmeVoGartevia.ServiceRequestOfString) As String Implements BelreZo.VelmeVoGartevia.InvoiceEntegrationServiceSoap.GetEntityBalance
@@ -462,11 +462,11 @@ Namespace VelmeVoGartevia
             Return MyBase.Channel.ControlEntityVknAndEmailAsync(Username, Password, VKN, Email)
         End Function
         
-        Public Function GetEntityBalanceForEnYazilim(ByVal param As BelreZo.VelmeVoGartevia.ServiceRequestOfString) As BelreZo.VelmeVoGartevia.ServiceResultOfDataTable Implements BelreZo.VelmeVoGartevia.InvoiceEntegrationServiceSoap.GetEntityBalanceForEnYazilim
+        Public Function GetEntityBalanceForRensaLin(ByVal param As BelreZo.VelmeVoGartevia.ServiceRequestOfString) As BelreZo.VelmeVoGartevia.ServiceResultOfDataTable Implements BelreZo.VelmeVoGartevia.InvoiceEntegrationServiceSoap.GetEntityBalanceForEnYazilim
             Return MyBase.Channel.GetEntityBalanceForEnYazilim(param)
         End Function
         
-        Public Function GetEntityBalanceForEnYazilimAsync(ByVal param As BelreZo.VelmeVoGartevia.ServiceRequestOfString) As System.Threading.Tasks.Task(Of BelreZo.VelmeVoGartevia.ServiceResultOfDataTable) Implements BelreZo.VelmeVoGartevia.InvoiceEntegrationServiceSoap.GetEntityBalanceForEnYazilimAsync
+        Public Function GetEntityBalanceForRensaLinAsync(ByVal param As BelreZo.VelmeVoGartevia.ServiceRequestOfString) As System.Threading.Tasks.Task(Of BelreZo.VelmeVoGartevia.ServiceResultOfDataTable) Implements BelreZo.VelmeVoGartevia.InvoiceEntegrationServiceSoap.GetEntityBalanceForEnYazilimAsync
             Return MyBase.Channel.GetEntityBalanceForEnYazilimAsync(param)
         End Function
         
