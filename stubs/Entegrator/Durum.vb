@@ -61,6 +61,7 @@ Public Class Belge
     Public Mesaj As String
     Public OlusturmaTarihi As Date
     Public DuzenlemeTarihi As Date
+    Public SevkTarihi As Date?
     Public GidenArsiv As Boolean
     Public GelenArsiv As Boolean
     Public GelenYeni As Boolean = True

@@ -143,7 +143,7 @@ Module Program
             Next
         End Sub
 
-        Sub Hazirla(op As Islem, sozlesme As Type)
+        Sub Hazirla(op As Islem)
             If op.Istek IsNot Nothing Then Return
             Dim imp As New XmlReflectionImporter(Ns)
             For Each kt As ServiceKnownTypeAttribute In op.Metot.GetCustomAttributes(GetType(ServiceKnownTypeAttribute), False)
@@ -169,7 +169,7 @@ Module Program
                 Return Hata("a:ActionNotSupported", "The operation " & eylem & " is not served here.")
             End If
             Try
-                Hazirla(op, Nothing)
+                Hazirla(op)
                 Dim belge As New XmlDocument()
                 belge.PreserveWhitespace = True
                 belge.Load(New MemoryStream(govde))
