@@ -102,6 +102,8 @@ Module Program
     Sub Yanitla(ctx As HttpListenerContext, kod As Integer, tur As String, veri As Byte())
         ctx.Response.StatusCode = kod
         ctx.Response.ContentType = tur
+        ' Each answer closes its connection: a kept-alive one sometimes stalls the client's next call.
+        ctx.Response.KeepAlive = False
         ctx.Response.ContentLength64 = veri.Length
         ctx.Response.OutputStream.Write(veri, 0, veri.Length)
         ctx.Response.OutputStream.Close()
