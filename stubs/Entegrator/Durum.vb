@@ -82,6 +82,11 @@ Public Class Belge
             Return New UTF8Encoding(False).GetBytes(Xml)
         End Get
     End Property
+
+    ''' <summary>Whether an id that a caller gives names this document: its document id or its ETTN.</summary>
+    Public Function Eslesir(id As String) As Boolean
+        Return id IsNot Nothing AndAlso (BelgeId = id.Trim() OrElse String.Equals(Ettn, id.Trim(), StringComparison.OrdinalIgnoreCase))
+    End Function
 End Class
 
 Public Class Durum

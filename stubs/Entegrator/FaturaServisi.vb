@@ -18,10 +18,6 @@ Public Class FaturaServisi
         Return D.Faturalar.Where(Function(f) Not f.EArsiv AndAlso f.AliciVkn = h.VknTckn)
     End Function
 
-    Shared Function Eslesir(f As Belge, id As String) As Boolean
-        Return id IsNot Nothing AndAlso (f.BelgeId = id.Trim() OrElse String.Equals(f.Ettn, id.Trim(), StringComparison.OrdinalIgnoreCase))
-    End Function
-
     Public Function SendInvoice(h As Hesap, invoices As InvoiceInfo()) As InvoiceIdentitiesResponse
         If invoices Is Nothing OrElse invoices.Length = 0 Then
             Return New InvoiceIdentitiesResponse With {.IsSucceded = False, .Message = "No invoice was sent."}
@@ -135,7 +131,7 @@ Public Class FaturaServisi
         If q.Status.HasValue Then sonuc = sonuc.Where(Function(f) f.Durum = CInt(q.Status.Value)).ToList()
         If q.StatusInList IsNot Nothing AndAlso q.StatusInList.Length > 0 Then sonuc = sonuc.Where(Function(f) q.StatusInList.Any(Function(s) CInt(s) = f.Durum)).ToList()
         If q.StatusNotInList IsNot Nothing Then sonuc = sonuc.Where(Function(f) Not q.StatusNotInList.Any(Function(s) CInt(s) = f.Durum)).ToList()
-        If q.InvoiceIds IsNot Nothing AndAlso q.InvoiceIds.Length > 0 Then sonuc = sonuc.Where(Function(f) q.InvoiceIds.Any(Function(i) Eslesir(f, i))).ToList()
+        If q.InvoiceIds IsNot Nothing AndAlso q.InvoiceIds.Length > 0 Then sonuc = sonuc.Where(Function(f) q.InvoiceIds.Any(Function(i) f.Eslesir(i))).ToList()
         If q.InvoiceNumbers IsNot Nothing AndAlso q.InvoiceNumbers.Length > 0 Then sonuc = sonuc.Where(Function(f) q.InvoiceNumbers.Any(Function(n) n IsNot Nothing AndAlso n.Trim() = f.Numara)).ToList()
         If q.IsArchived.HasValue Then sonuc = sonuc.Where(Function(f) If(gelen, f.GelenArsiv, f.GidenArsiv) = q.IsArchived.Value).ToList()
         If Not String.IsNullOrWhiteSpace(q.TargetTcknVkn) Then sonuc = sonuc.Where(Function(f) If(gelen, f.SaticiVkn, f.AliciVkn) = q.TargetTcknVkn.Trim()).ToList()
@@ -207,7 +203,7 @@ Public Class FaturaServisi
     End Function
 
     Public Function GetInboxInvoice(h As Hesap, invoiceId As String) As InvoiceResponse
-        Dim f = Gelen(h).FirstOrDefault(Function(b) Eslesir(b, invoiceId))
+        Dim f = Gelen(h).FirstOrDefault(Function(b) b.Eslesir(invoiceId))
         If f Is Nothing Then Return New InvoiceResponse With {.IsSucceded = False, .Message = "No incoming invoice " & invoiceId & "."}
         f.GelenYeni = False
         Return New InvoiceResponse With {.IsSucceded = True, .Value = New InvoiceInfo With {
@@ -222,18 +218,18 @@ Public Class FaturaServisi
     End Function
 
     Public Function GetInboxInvoiceData(h As Hesap, invoiceId As String) As InvoiceDataResponse
-        Return Veri(Gelen(h).FirstOrDefault(Function(b) Eslesir(b, invoiceId)), invoiceId, "incoming")
+        Return Veri(Gelen(h).FirstOrDefault(Function(b) b.Eslesir(invoiceId)), invoiceId, "incoming")
     End Function
 
     Public Function GetOutboxInvoiceData(h As Hesap, invoiceId As String) As InvoiceDataResponse
-        Return Veri(Giden(h).FirstOrDefault(Function(b) Eslesir(b, invoiceId)), invoiceId, "outgoing")
+        Return Veri(Giden(h).FirstOrDefault(Function(b) b.Eslesir(invoiceId)), invoiceId, "outgoing")
     End Function
 
     Public Function SendDocumentResponse(h As Hesap, responses As DocumentResponseInfo()) As FlagResponse
         If responses Is Nothing OrElse responses.Length = 0 Then Return New FlagResponse With {.IsSucceded = False, .Message = "No answer was sent."}
         Dim bulunan As New List(Of Belge)
         For Each r In responses
-            Dim f = Gelen(h).FirstOrDefault(Function(b) Eslesir(b, r.InvoiceId))
+            Dim f = Gelen(h).FirstOrDefault(Function(b) b.Eslesir(r.InvoiceId))
             If f Is Nothing Then Return New FlagResponse With {.IsSucceded = False, .Message = "No incoming invoice " & r.InvoiceId & "."}
             If f.Durum <> InvoiceStatus.WaitingForAprovement Then
                 Return New FlagResponse With {.IsSucceded = False, .Message = "Invoice " & f.Numara & " does not wait for an answer (status " & CType(f.Durum, InvoiceStatus).ToString() & ")."}
@@ -260,7 +256,7 @@ Public Class FaturaServisi
 
     Public Function CancelEArchiveInvoice(h As Hesap, cancelInvoiceContext As EArchiveCancelInvoiceContext) As FlagResponse
         Dim id = If(cancelInvoiceContext Is Nothing, Nothing, cancelInvoiceContext.InvoiceId)
-        Dim f = Giden(h).FirstOrDefault(Function(b) Eslesir(b, id))
+        Dim f = Giden(h).FirstOrDefault(Function(b) b.Eslesir(id))
         If f Is Nothing Then Return New FlagResponse With {.IsSucceded = False, .Message = "No outgoing invoice " & id & "."}
         If Not f.EArsiv Then Return New FlagResponse With {.IsSucceded = False, .Message = "Invoice " & f.Numara & " is an e-invoice; only e-archive invoices can be cancelled."}
         If f.Durum = InvoiceStatus.EArchivedCanceled Then Return New FlagResponse With {.IsSucceded = False, .Message = "Invoice " & f.Numara & " is already cancelled."}
@@ -275,7 +271,7 @@ Public Class FaturaServisi
         Dim kutu = If(isInbox, Gelen(h), Giden(h)).ToList()
         Dim bulunan As New List(Of Belge)
         For Each id In invoiceIds
-            Dim f = kutu.FirstOrDefault(Function(b) Eslesir(b, id))
+            Dim f = kutu.FirstOrDefault(Function(b) b.Eslesir(id))
             If f Is Nothing Then Return New FlagResponse With {.IsSucceded = False, .Message = "No " & If(isInbox, "incoming", "outgoing") & " invoice " & id & "."}
             bulunan.Add(f)
         Next

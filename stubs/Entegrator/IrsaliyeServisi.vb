@@ -18,10 +18,6 @@ Public Class IrsaliyeServisi
         Return D.Irsaliyeler.Where(Function(f) f.AliciVkn = h.VknTckn)
     End Function
 
-    Shared Function Eslesir(f As Belge, id As String) As Boolean
-        Return id IsNot Nothing AndAlso (f.BelgeId = id.Trim() OrElse String.Equals(f.Ettn, id.Trim(), StringComparison.OrdinalIgnoreCase))
-    End Function
-
     ''' <summary>Sets the answer's IsSucceded and, where the response type carries one, its Message; the message is also logged.</summary>
     Shared Function Cevap(Of T As {Response, New})(basarili As Boolean, mesaj As String) As T
         Dim r As New T With {.IsSucceded = basarili}
@@ -103,7 +99,7 @@ Public Class IrsaliyeServisi
         Dim sonuc = liste.ToList()
         If q Is Nothing Then Return sonuc
         sonuc = sonuc.Where(Function(f) Durum.TarihUyar(f.DuzenlemeTarihi, q.ExecutionStartDate, q.ExecutionEndDate)).ToList()
-        If q.DespatchIds IsNot Nothing AndAlso q.DespatchIds.Length > 0 Then sonuc = sonuc.Where(Function(f) q.DespatchIds.Any(Function(i) Eslesir(f, i))).ToList()
+        If q.DespatchIds IsNot Nothing AndAlso q.DespatchIds.Length > 0 Then sonuc = sonuc.Where(Function(f) q.DespatchIds.Any(Function(i) f.Eslesir(i))).ToList()
         If q.DespatchNumbers IsNot Nothing AndAlso q.DespatchNumbers.Length > 0 Then sonuc = sonuc.Where(Function(f) q.DespatchNumbers.Any(Function(n) n IsNot Nothing AndAlso n.Trim() = f.Numara)).ToList()
         If q.Statuses IsNot Nothing AndAlso q.Statuses.Length > 0 Then sonuc = sonuc.Where(Function(f) q.Statuses.Contains(f.Durum)).ToList()
         If q.IsArchived.HasValue Then sonuc = sonuc.Where(Function(f) If(gelen, f.GelenArsiv, f.GidenArsiv) = q.IsArchived.Value).ToList()
@@ -196,7 +192,7 @@ Public Class IrsaliyeServisi
     End Function
 
     Public Function GetInboxDespatch(h As Hesap, despatchId As String) As DespatchResponse
-        Dim f = Gelen(h).FirstOrDefault(Function(b) Eslesir(b, despatchId))
+        Dim f = Gelen(h).FirstOrDefault(Function(b) b.Eslesir(despatchId))
         If f Is Nothing Then Return Cevap(Of DespatchResponse)(False, "No incoming despatch " & despatchId & ".")
         f.GelenYeni = False
         Dim r = Cevap(Of DespatchResponse)(True, "")
@@ -206,7 +202,7 @@ Public Class IrsaliyeServisi
 
     Function Veri(kutu As IEnumerable(Of Belge), q As DespatchQueryModel, yon As String) As DespatchesDataResponse
         Dim ids = If(q Is Nothing OrElse q.DespatchIds Is Nothing, New String() {}, q.DespatchIds)
-        Dim liste = kutu.Where(Function(f) ids.Any(Function(i) Eslesir(f, i))).ToList()
+        Dim liste = kutu.Where(Function(f) ids.Any(Function(i) f.Eslesir(i))).ToList()
         If liste.Count = 0 Then Return Cevap(Of DespatchesDataResponse)(False, "No " & yon & " despatch " & String.Join(", ", ids) & ".")
         Dim r = Cevap(Of DespatchesDataResponse)(True, "")
         r.Value = New PagedResponseOfDespatchData With {.Items = liste.Select(Function(f) New DespatchData With {.Data = f.XmlBaytlari}).ToArray()}
@@ -225,7 +221,7 @@ Public Class IrsaliyeServisi
         If receiptAdvices Is Nothing OrElse receiptAdvices.Length = 0 Then Return Cevap(Of FlagResponse)(False, "No receipt advice was sent.")
         Dim bulunan As New List(Of Belge)
         For Each a In receiptAdvices
-            Dim f = Gelen(h).FirstOrDefault(Function(b) Eslesir(b, a.InboxDespatchId))
+            Dim f = Gelen(h).FirstOrDefault(Function(b) b.Eslesir(a.InboxDespatchId))
             If f Is Nothing Then Return Cevap(Of FlagResponse)(False, "No incoming despatch " & a.InboxDespatchId & ".")
             If f.Durum <> DespatchStatus.WaitingForApprovement Then Return Cevap(Of FlagResponse)(False, "Despatch " & f.Numara & " was already answered.")
             Dim satirIds = Hepsi(XElement.Parse(f.Xml), "DespatchLine").Select(Function(s) Metin(s, "ID")).ToList()
@@ -259,7 +255,7 @@ Public Class IrsaliyeServisi
         Dim kutu = If(isInbox, Gelen(h), Giden(h)).ToList()
         Dim bulunan As New List(Of Belge)
         For Each id In despatchesId
-            Dim f = kutu.FirstOrDefault(Function(b) Eslesir(b, id))
+            Dim f = kutu.FirstOrDefault(Function(b) b.Eslesir(id))
             If f Is Nothing Then Return Cevap(Of FlagResponse)(False, "No " & If(isInbox, "incoming", "outgoing") & " despatch " & id & ".")
             bulunan.Add(f)
         Next
