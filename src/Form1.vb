@@ -46,7 +46,7 @@ Public Class Form1
 
 
         Catch ex As Exception
-
+            MsgBox("Gönderilemedi." & ex.Message)
         End Try
     End Sub
 
@@ -72,17 +72,18 @@ Public Class Form1
                 For i As Integer = 0 To IRSFIS.Count - 1
                     fi = irs.IrsaliyeGonder(IRSFIS(i))
                 Next
-                ' Only the last despatch note's response is checked. When it fails, no message is
-                ' shown.
+                ' Only the last despatch note's response is checked.
                 If fi.IsSucceded Then
                     MsgBox("Gönderildi.")
+                Else
+                    MsgBox("Gönderilemedi.")
                 End If
             Else
                 Exit Sub
             End If
 
         Catch ex As Exception
-
+            MsgBox("Gönderilemedi." & ex.Message)
         End Try
     End Sub
 
@@ -94,6 +95,7 @@ Public Class Form1
         Try
             fat.GetKul("")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

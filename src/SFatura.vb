@@ -194,7 +194,7 @@ Public Class SFatura
                             .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISCARUNVAN}},
                         .PartyIdentification = New SFaturaGartevia.PartyIdentificationType() {
                             New SFaturaGartevia.PartyIdentificationType With {
-                                .ID = New SFaturaGartevia.IDType With {.Value = Fatfis.FATFISVERHESNO, .schemeID = "VKN"}}},
+                                .ID = New SFaturaGartevia.IDType With {.Value = If(Fatfis.FATFISVERHESNO <> "", Fatfis.FATFISVERHESNO, Fatfis.FATFISTCKIMLIKNO), .schemeID = If(Fatfis.FATFISVERHESNO <> "", "VKN", "TCKN")}}},
                         .PostalAddress = New SFaturaGartevia.AddressType With {
                             .CityName = New SFaturaGartevia.CityNameType With {.Value = Fatfis.FATFISIL.ToString},
                             .StreetName = New SFaturaGartevia.StreetNameType With {.Value = Fatfis.FATFISADRES1.ToString},
@@ -232,14 +232,14 @@ Public Class SFatura
 
             ' PayableAmount and TaxInclusiveAmount both take the grand total, and
             ' AllowanceTotalAmount takes the header discount total.
-            fatura1.LegalMonetaryTotal = New SFaturaGartevia.MonetaryTotalType With {.LineExtensionAmount = New SFaturaGartevia.LineExtensionAmountType With {.Value = Fatfis.FATFISMALTOP, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .TaxExclusiveAmount = New SFaturaGartevia.TaxExclusiveAmountType With {.Value = Fatfis.FATFISKDVTUTARI, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .AllowanceTotalAmount = New SFaturaGartevia.AllowanceTotalAmountType With {.Value = Fatfis.FATFISKALINDYTOP, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .TaxInclusiveAmount = New SFaturaGartevia.TaxInclusiveAmountType With {.Value = Fatfis.FATFISGENTOPLAM, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .PayableAmount = New SFaturaGartevia.PayableAmountType With {.Value = Fatfis.FATFISGENTOPLAM, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}}
+            fatura1.LegalMonetaryTotal = New SFaturaGartevia.MonetaryTotalType With {.LineExtensionAmount = New SFaturaGartevia.LineExtensionAmountType With {.Value = Fatfis.FATFISMALTOP, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .TaxExclusiveAmount = New SFaturaGartevia.TaxExclusiveAmountType With {.Value = Fatfis.FATFISKDVMATRAHI, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .AllowanceTotalAmount = New SFaturaGartevia.AllowanceTotalAmountType With {.Value = Fatfis.FATFISKALINDYTOP, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .TaxInclusiveAmount = New SFaturaGartevia.TaxInclusiveAmountType With {.Value = Fatfis.FATFISGENTOPLAM, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}, .PayableAmount = New SFaturaGartevia.PayableAmountType With {.Value = Fatfis.FATFISGENTOPLAM, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}}
 
             ' The first note spells out the grand total in Turkish words between # marks, followed
             ' by the currency code. For example, a total of 1250 gives "Yalnız #Bin İki Yüz Elli#"
-            ' and then the code. SayiOkunusu takes a Long, so the total is converted to a whole
-            ' number and any fraction is not spelled out.
+            ' and then the code. SayiOkunusu takes a Long, so the fraction of the total is dropped
+            ' and not spelled out.
             fatura1.Note = New SFaturaGartevia.NoteType() {
-                New SFaturaGartevia.NoteType With {.Value = "Yalnız #" + SayiOkunusu(Fatfis.FATFISGENTOPLAM).ToString + "#" + MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)},
+                New SFaturaGartevia.NoteType With {.Value = "Yalnız #" + SayiOkunusu(Fix(CDec(Fatfis.FATFISGENTOPLAM))).ToString + "#" + MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)},
                 New SFaturaGartevia.NoteType With {.Value = Fatfis.FATFISACIKLAMA2},
                 New SFaturaGartevia.NoteType With {.Value = Fatfis.FATFISACIKLAMA3}}
 
@@ -267,12 +267,12 @@ Public Class SFatura
 
             Dim arsivBil As New SFaturaGartevia.EArchiveInvoiceInformation With {.DeliveryType = eGonderim}
             ' LocalDocumentId and the invoice ID both take FATFISEVRAKNO1, and the target customer
-            ' uses the same tax number placed in the customer party.
+            ' uses the same tax or national ID number placed in the customer party.
             Return New SFaturaGartevia.InvoiceInfo With {
                 .EArchiveInvoiceInfo = arsivBil,
                 .LocalDocumentId = Fatfis.FATFISEVRAKNO1,
                 .Invoice = fatura1,
-                .TargetCustomer = New SFaturaGartevia.CustomerInfo With {.VknTckn = Fatfis.FATFISVERHESNO},
+                .TargetCustomer = New SFaturaGartevia.CustomerInfo With {.VknTckn = If(Fatfis.FATFISVERHESNO <> "", Fatfis.FATFISVERHESNO, Fatfis.FATFISTCKIMLIKNO)},
                 .Scenario = kontorfaturamu}
 
 
@@ -306,7 +306,7 @@ Public Class SFatura
                         .PriceAmount = New SFaturaGartevia.PriceAmountType With {
                         .Value = If(Fatfis.FATFISDOVKOD <> "" And Fatfis.FATFISDOVKOD <> "TRY", item.FATHARDOVFIYAT, item.FATHARFIYAT),
                         .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}}
-                lineitem.InvoicedQuantity = New SFaturaGartevia.InvoicedQuantityType With {.unitCode = MIsl.BirimDonusum(item.FATHARSTKBRM, Enums.Eta.BirimTip.TNU), .Value = item.FATHARMIKTAR}
+                lineitem.InvoicedQuantity = New SFaturaGartevia.InvoicedQuantityType With {.unitCode = item.FATHARSTKBRM, .Value = item.FATHARMIKTAR}
                 ' The line amount is unit price times quantity, before any discount. For example,
                 ' 12.50 × 4 = 50.00.
                 lineitem.LineExtensionAmount = New SFaturaGartevia.LineExtensionAmountType With {.Value = If(Fatfis.FATFISDOVKOD <> "" And Fatfis.FATFISDOVKOD <> "TRY", item.FATHARDOVFIYAT, item.FATHARFIYAT) * item.FATHARMIKTAR, .currencyID = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}
@@ -682,6 +682,8 @@ Public Class SFatura
             Return fatmed
         Catch ex As Exception
             Throw ex
+        Finally
+            Baglan.Close()
         End Try
     End Function
 
@@ -1012,9 +1014,9 @@ Public Class SFatura
                 Dim lablegonderici As String = ""
                 Dim lablealici As String = ""
 
-                ' Receiver and sender aliases are paired by index. SenderboxAliases must have at
-                ' least as many entries as ReceiverboxAliases, or this throws. One row is produced
-                ' per receiver alias.
+                ' Receiver and sender aliases are paired by index. A receiver alias with no sender
+                ' alias at its index gets an empty sender alias. One row is produced per receiver
+                ' alias.
                 For a = 0 To request.Value.ReceiverboxAliases.Count - 1
 
                     requestKuls.Add(
@@ -1024,7 +1026,7 @@ Public Class SFatura
                             .KULILKKAYITTAR = request.Value.Definition.CreateDateUtc,
                             .KULVKN = request.Value.Definition.Identifier,
                             .KULALICIURN = request.Value.ReceiverboxAliases(a).Alias.ToString.Trim,
-                            .KULGONDERICIURN = request.Value.SenderboxAliases(a).Alias.ToString.Trim,
+                            .KULGONDERICIURN = If(a < request.Value.SenderboxAliases.Count, request.Value.SenderboxAliases(a).Alias.ToString.Trim, ""),
                             .KULSISTEMKAYITTAR = request.Value.Definition.SystemCreateDate,
                             .KULUNVAN = request.Value.Definition.Title,
                             .KULTIPI = request.Value.Definition.Type

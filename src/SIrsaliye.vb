@@ -125,9 +125,10 @@ Public Class SIrsaliye
             End If
             Dim Delivery As New DeliveryType
             Delivery.ID = New IDType With {.Value = "1"}
-            ' Both the date and the time of dispatch come from the single slip date IRSFISTAR.
+            ' The date of dispatch is the slip date IRSFISTAR, and the time the slip time IRSFISSAAT
+            ' (the date's own time when the slip has none).
             Delivery.Despatch = New DespatchType With {.ActualDespatchDate = New ActualDespatchDateType With {.Value = IrsFis.IRSFISTAR},
-                                                       .ActualDespatchTime = New ActualDespatchTimeType With {.Value = IrsFis.IRSFISTAR}}
+                                                       .ActualDespatchTime = New ActualDespatchTimeType With {.Value = If(IrsFis.IRSFISSAAT <> "", CDate(IrsFis.IRSFISSAAT), IrsFis.IRSFISTAR)}}
             ' The carrier party is added only when both its identifier and its title are present.
             ' Otherwise CarrierParty stays unset.
             If Toplamlar.TcKimlikNoTasiyici <> "" And Toplamlar.TasUnvan <> "" Then
@@ -197,9 +198,9 @@ Public Class SIrsaliye
                 Dim Cust1 As New PartyType
                 .Party = Cust1
                 .Party.PartyName = New PartyNameType With {.Name = New NameType1 With {.Value = IrsFis.IRSFISCARUNVAN}}
-                ' With no tax number on the slip, the party is identified by IRSFISSURUCUTCNO
-                ' under scheme TCKN.
-                Cust1.PartyIdentification = {New PartyIdentificationType With {.ID = New IDType With {.Value = If(IrsFis.IRSFISVERHESNO <> "", IrsFis.IRSFISVERHESNO, IrsFis.IRSFISSURUCUTCNO), .schemeID = If(IrsFis.IRSFISVERHESNO <> "", "VKN", "TCKN")}}}
+                ' With no tax number on the slip, the party is identified by the customer's
+                ' national ID IRSFISTCKIMLIKNO under scheme TCKN.
+                Cust1.PartyIdentification = {New PartyIdentificationType With {.ID = New IDType With {.Value = If(IrsFis.IRSFISVERHESNO <> "", IrsFis.IRSFISVERHESNO, IrsFis.IRSFISTCKIMLIKNO), .schemeID = If(IrsFis.IRSFISVERHESNO <> "", "VKN", "TCKN")}}}
                 Cust1.PostalAddress = New AddressType With {.Country = New CountryType With {.Name = New NameType1 With {.Value = Toplamlar.AdrFatUlke}, .IdentificationCode = New IdentificationCodeType With {.Value = "TR"}},
                                                                   .CityName = New CityNameType With {.Value = Toplamlar.AdrFatIl},
                                                                   .StreetName = New StreetNameType With {.Value = Toplamlar.AdrFatAdres1 & Toplamlar.AdrFatAdres2 & Toplamlar.AdrFatAdres3},
@@ -213,7 +214,7 @@ Public Class SIrsaliye
                 Dim Cust2 As New PartyType
                 .Party = Cust2
                 .Party.PartyName = New PartyNameType With {.Name = New NameType1 With {.Value = IrsFis.IRSFISCARUNVAN}}
-                Cust2.PartyIdentification = {New PartyIdentificationType With {.ID = New IDType With {.Value = If(IrsFis.IRSFISVERHESNO <> "", IrsFis.IRSFISVERHESNO, IrsFis.IRSFISSURUCUTCNO), .schemeID = If(IrsFis.IRSFISVERHESNO <> "", "VKN", "TCKN")}}}
+                Cust2.PartyIdentification = {New PartyIdentificationType With {.ID = New IDType With {.Value = If(IrsFis.IRSFISVERHESNO <> "", IrsFis.IRSFISVERHESNO, IrsFis.IRSFISTCKIMLIKNO), .schemeID = If(IrsFis.IRSFISVERHESNO <> "", "VKN", "TCKN")}}}
                 Cust2.PostalAddress = New AddressType With {.Country = New CountryType With {.Name = New NameType1 With {.Value = Toplamlar.AdrFatUlke}, .IdentificationCode = New IdentificationCodeType With {.Value = "TR"}},
                                                                   .CityName = New CityNameType With {.Value = Toplamlar.AdrFatIl},
                                                                   .StreetName = New StreetNameType With {.Value = Toplamlar.AdrFatAdres1},
@@ -237,12 +238,11 @@ Public Class SIrsaliye
     Private Function IrsaliyeKalemleriniOlustur(ByVal Irsfis As ModelIrsaliyeGrup.IRSFIS) As DespatchLineType()
         Try
             Dim Isl As New ManageEIslemler(Command, MasterName, KulKod)
-            ' The array gets Count + 1 slots and each line is stored at the index equal to its
-            ' IRSHARSIRANO, not in loop order. So every sequence number must lie between 0 and
-            ' Count, or an IndexOutOfRangeException is thrown. Any slot no line fills stays
-            ' Nothing in the returned array. For example, three lines numbered 1, 2, 3 fill slots
-            ' 1 to 3 and leave slot 0 empty.
-            Dim Despatchline(Irsfis.IRSHAREKET.Count) As DespatchLineType
+            ' The array gets Count slots and each line is stored at index IRSHARSIRANO - 1, not in
+            ' loop order. So sequence numbers must run from 1 to Count, or an
+            ' IndexOutOfRangeException is thrown. For example, three lines numbered 1, 2, 3 fill
+            ' slots 0 to 2.
+            Dim Despatchline(Irsfis.IRSHAREKET.Count - 1) As DespatchLineType
             For Each it In Irsfis.IRSHAREKET
                 Dim Kalem As New DespatchLineType
                 ' The line ID, order line reference and per-line shipment and delivery IDs all
@@ -251,14 +251,14 @@ Public Class SIrsaliye
                 Kalem.OrderLineReference = New OrderLineReferenceType With {.LineID = New LineIDType With {.Value = it.IRSHARSIRANO}}
                 Kalem.Shipment = {New ShipmentType With {.ID = New IDType() With {.Value = it.IRSHARSIRANO}, .Delivery = New DeliveryType With {.ID = New IDType With {.Value = it.IRSHARSIRANO}}}}
                 Kalem.Item = New ItemType With {.Name = New NameType1 With {.Value = it.IRSHARSTKCINS}, .SellersItemIdentification = New ItemIdentificationType With {.ID = New IDType With {.Value = it.IRSHARSTKKOD}}}
-                ' The same unit conversion is applied to the delivered, oversupply and outstanding
-                ' quantities, so all three carry one unit code.
-                Kalem.DeliveredQuantity = New DeliveredQuantityType With {.Value = it.IRSHARMIKTAR, .unitCode = Isl.BirimDonusum(it.IRSHARSTKBRM, BirimTip.Eta)}
-                Kalem.OversupplyQuantity = New OversupplyQuantityType With {.Value = 0, .unitCode = Isl.BirimDonusum(it.IRSHARSTKBRM, BirimTip.Eta)}
-                Kalem.OutstandingQuantity = New OutstandingQuantityType With {.Value = 0, .unitCode = Isl.BirimDonusum(it.IRSHARSTKBRM, BirimTip.Eta)}
+                ' The unit, converted when the slip was loaded, is given to the delivered,
+                ' oversupply and outstanding quantities, so all three carry one unit code.
+                Kalem.DeliveredQuantity = New DeliveredQuantityType With {.Value = it.IRSHARMIKTAR, .unitCode = it.IRSHARSTKBRM}
+                Kalem.OversupplyQuantity = New OversupplyQuantityType With {.Value = 0, .unitCode = it.IRSHARSTKBRM}
+                Kalem.OutstandingQuantity = New OutstandingQuantityType With {.Value = 0, .unitCode = it.IRSHARSTKBRM}
                 Kalem.OutstandingReason = {New OutstandingReasonType With {.Value = ""}}
                 Kalem.Note = {New NoteType With {.Value = it.IRSHARACIKLAMA}}
-                Despatchline(it.IRSHARSIRANO) = Kalem
+                Despatchline(it.IRSHARSIRANO - 1) = Kalem
             Next
             Return Despatchline
         Catch ex As Exception
@@ -397,9 +397,7 @@ Public Class SIrsaliye
                     Dtl.IRSHARTOPOTV = CType(tablo.Rows(j)("IRSHARTOPOTV"), Decimal).ToString("n2")
                     DtlList.Add(Dtl)
                 Next
-                ' Unlike the IRSHAR query above, this table name has no SirketName prefix, so it
-                ' is read from the connection's default database.
-                komut.CommandText = "SELECT * FROM IRSFIS WITH(NOLOCK) WHERE IRSFISREFNO=" & refno(i) & ""
+                komut.CommandText = "SELECT * FROM " & SirketName & "..IRSFIS WITH(NOLOCK) WHERE IRSFISREFNO=" & refno(i) & ""
                 tablo.Clear()
                 da.Fill(tablo)
                 ' If several header rows match, the last one wins. If none match, an empty IRSFIS
@@ -515,6 +513,8 @@ Public Class SIrsaliye
             Return List
         Catch ex As Exception
             Throw ex
+        Finally
+            Baglan.Close()
         End Try
     End Function
 
@@ -746,15 +746,14 @@ Public Class SIrsaliye
             If result.Value IsNot Nothing Then
                 Dim urn As String = ""
                 Dim gurn As String = ""
-                ' Sender aliases are read with the same index as receiver aliases. There must be
-                ' at least as many sender aliases as receiver aliases, or an
-                ' IndexOutOfRangeException is thrown.
+                ' Sender aliases are read with the same index as receiver aliases. A receiver alias
+                ' with no sender alias at its index gets an empty sender alias.
                 For i = 0 To result.Value.ReceiverboxAliases.Count - 1
                     List.Add(New KullaniciGartevia With {.KULFLAG = True,
                                                        .KULILKKAYITTAR = result.Value.Definition.CreateDateUtc,
                                                        .KULVKN = result.Value.Definition.Identifier,
                                                        .KULALICIURN = result.Value.ReceiverboxAliases(i).Alias.ToString.Trim,
-                                                       .KULGONDERICIURN = result.Value.SenderboxAliases(i).Alias.ToString.Trim,
+                                                       .KULGONDERICIURN = If(i < result.Value.SenderboxAliases.Count, result.Value.SenderboxAliases(i).Alias.ToString.Trim, ""),
                                                        .KULSISTEMKAYITTAR = result.Value.Definition.SystemCreateDate,
                                                        .KULUNVAN = result.Value.Definition.Title,
                                                        .KULTIPI = result.Value.Definition.Type})

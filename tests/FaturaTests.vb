@@ -13,6 +13,7 @@ Public Class FaturaTests
 
     Public Sub New()
         Veri.IsletmeyiHazirla()
+        Veri.FormlariBaslat()
         For Each alan In {"GGelenIndirilen", "GGelenArsiv", "GGidenIndirilen", "GGidenArsiv"}
             Dim klasor = IO.Path.Combine(IO.Path.GetTempPath(), "belrezo-test", Guid.NewGuid().ToString("N"), alan) & IO.Path.DirectorySeparatorChar
             IO.Directory.CreateDirectory(klasor)
@@ -26,7 +27,7 @@ Public Class FaturaTests
         Dim toplam = satirlar.Sum(Function(s) s.Miktar * s.Fiyat)
         Veri.Ekle("FATFIS", "FATFISREFNO", refno, "FATFISEVRAKNO1", numara, "FATFISTAR", New Date(2026, 12, 10), "FATFISSAAT", "10:30:00",
                   "FATFISCARUNVAN", "ALICI " & aliciVkn, "FATFISVERHESNO", aliciVkn, "FATFISIL", "Ankara", "FATFISULKE", "Türkiye", "FATFISDOVKOD", doviz,
-                  "FATFISMALTOP", toplam, "FATFISKDVORANI", 20, "FATFISKDVTUTARI", toplam * 0.2D, "FATFISGENTOPLAM", toplam * 1.2D)
+                  "FATFISMALTOP", toplam, "FATFISKDVMATRAHI", toplam, "FATFISKDVORANI", 20, "FATFISKDVTUTARI", toplam * 0.2D, "FATFISGENTOPLAM", toplam * 1.2D)
         For i = 0 To satirlar.Length - 1
             Veri.Ekle("FATHAR", "FATHARREFNO", refno, "FATHARSIRANO", i + 1, "FATHARSTKKOD", satirlar(i).Kod, "FATHARSTKCINS", "Mal " & satirlar(i).Kod,
                       "FATHARSTKBRM", satirlar(i).Birim, "FATHARMIKTAR", satirlar(i).Miktar, "FATHARFIYAT", satirlar(i).Fiyat * 30, "FATHARDOVFIYAT", satirlar(i).Fiyat,
@@ -105,8 +106,20 @@ Public Class FaturaTests
             Assert.Equal((durum.Fiyat, durum.Kod), (CDec(fiyat.Value), fiyat.@currencyID))
             Assert.Equal(durum.Fiyat * 4, CDec(kalemler(0).Element(Cbc + "LineExtensionAmount").Value))
             Assert.Equal(1506D, CDec(ubl.Element(Cac + "LegalMonetaryTotal").Element(Cbc + "PayableAmount").Value))
+            Assert.Equal(1255D, CDec(ubl.Element(Cac + "LegalMonetaryTotal").Element(Cbc + "TaxExclusiveAmount").Value))
             Assert.Equal("Yalnız #Bin Beş Yüz Altı#" & durum.Kod, ubl.Elements(Cbc + "Note").First().Value)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub VergiNumarasiOlmayanAliciTcknIleTanimlanir()
+        Veri.Ekle("FATFIS", "FATFISREFNO", 2313, "FATFISEVRAKNO1", "TST2026000002313", "FATFISTCKIMLIKNO", "12345678901", "FATFISGENTOPLAM", 10)
+        Dim fat As New BelreZo.SFatura
+
+        Dim bilgi = fat.FaturaOlustur(fat.FaturaModelDoldur(New List(Of Integer) From {2313})(0))
+
+        Dim alici = bilgi.Invoice.AccountingCustomerParty.Party.PartyIdentification(0).ID
+        Assert.Equal(("12345678901", "TCKN", "12345678901"), (alici.Value, alici.schemeID, bilgi.TargetCustomer.VknTckn))
     End Sub
 
     <Fact>
@@ -195,6 +208,8 @@ Public Class FaturaTests
         Assert.NotEmpty(karsi)
         Assert.All(karsi, Sub(k) Assert.Equal("9876543210", k.KULVKN))
         Assert.NotEmpty(karsi(0).KULALICIURN)
+        Assert.Equal({("urn:mail:defaultpk@ucuncu.com.tr", "urn:mail:defaultgb@ucuncu.com.tr"), ("urn:mail:faturapk@ucuncu.com.tr", "")},
+                     fat.GetKul("4444444444").Select(Function(k) (k.KULALICIURN, k.KULGONDERICIURN)))
         Assert.Empty(fat.GetKul("5555555555"))
         Assert.Empty(fat.GetKul(""))
     End Sub

@@ -17,6 +17,7 @@ Public Class IrsaliyeTests
     Shared ReadOnly Damga As String = (Date.Now.Ticks \ TimeSpan.TicksPerSecond Mod 100000).ToString("00000")
 
     Sub New()
+        Veri.FormlariBaslat()
         EIrsaliye.GGelenIndirilen = YeniKlasor()
         EIrsaliye.GGidenIndirilen = YeniKlasor()
     End Sub
@@ -65,6 +66,27 @@ Public Class IrsaliyeTests
         Assert.Null(Yol(belge2, "Shipment", "ShipmentStage"))
         Assert.Null(Yol(belge2, "Shipment", "Delivery", "CarrierParty"))
         Assert.Equal("Ankara", Deger(belge2, "Shipment", "Delivery", "DeliveryAddress", "CityName"))
+    End Sub
+
+    <Fact>
+    Public Sub IrsaliyeOlusturKalemleriMusteriKimliginiVeSevkSaatiniFistenAlir()
+        IrsaliyeYaz(4003, "")
+        Using baglanti As New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString),
+              komut As New SqlCommand("UPDATE IRSFIS SET IRSFISTCKIMLIKNO = @Tckn WHERE IRSFISREFNO = @RefNo", baglanti)
+            komut.Parameters.AddWithValue("@Tckn", "12345678901")
+            komut.Parameters.AddWithValue("@RefNo", 4003)
+            baglanti.Open()
+            komut.ExecuteNonQuery()
+        End Using
+        Dim s As New SIrsaliye
+
+        Dim irsaliye = s.IrsaliyeOlustur(s.IrsaliyeModelDoldur(New List(Of Integer) From {4003})(0)).DespatchAdvice
+
+        Assert.Equal({"1", "2"}, irsaliye.DespatchLine.Select(Function(k) k.ID.Value))
+        For Each parti In {irsaliye.DeliveryCustomerParty, irsaliye.BuyerCustomerParty}
+            Assert.Equal(("12345678901", "TCKN"), (parti.Party.PartyIdentification(0).ID.Value, parti.Party.PartyIdentification(0).ID.schemeID))
+        Next
+        Assert.Equal(New TimeSpan(10, 30, 0), irsaliye.Shipment.Delivery.Despatch.ActualDespatchTime.Value.TimeOfDay)
     End Sub
 
     <Fact>
@@ -158,6 +180,8 @@ Public Class IrsaliyeTests
 
         Assert.Equal(("1234567890", "BELREZO TEKSTIL SANAYI VE TICARET A.S.", "urn:mail:defaultpk@belrezo.com.tr", "urn:mail:defaultgb@belrezo.com.tr"),
                      (kul.KULVKN, kul.KULUNVAN, kul.KULALICIURN, kul.KULGONDERICIURN))
+        Assert.Equal({("urn:mail:defaultpk@ucuncu.com.tr", "urn:mail:defaultgb@ucuncu.com.tr"), ("urn:mail:faturapk@ucuncu.com.tr", "")},
+                     s.GetKul("4444444444").Select(Function(k) (k.KULALICIURN, k.KULGONDERICIURN)))
         Assert.Empty(s.GetKul("1111111111"))
     End Sub
 

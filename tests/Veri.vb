@@ -53,4 +53,14 @@ Module Veri
              "BULVARCADDESOKAK", "Bağdat Caddesi", "BINANO", "12", "KAPINO", "3")
         hazir = True
     End Sub
+
+    ''' <summary>
+    ''' Starts Windows Forms on the test's thread, as the program does with its window before any
+    ''' listing. The listings' download threads each make a SaveFileDialog, and Mono fails to make
+    ''' the first ones when two threads make them at once.
+    ''' </summary>
+    Sub FormlariBaslat()
+        Using New Windows.Forms.SaveFileDialog()
+        End Using
+    End Sub
 End Module

@@ -298,7 +298,7 @@ Public Class FaturaServisi
         Dim tarih = a.SistemKayitTarihi.ToString("yyyy-MM-ddTHH:mm:ss")
         Return New UserAliassesResponse With {.IsSucceded = True, .Value = New UserAliasses With {
             .Definition = New SystemUserDefinition With {.CreateDateUtc = a.IlkKayitTarihi, .Identifier = a.VknTckn, .Title = a.Unvan, .Type = a.Tip, .SystemCreateDate = tarih},
-            .ReceiverboxAliases = {New SystemUserAlias With {.Alias = a.AliciEtiket, .Type = 1, .SystemCreateDate = tarih, .Enabled = True}},
-            .SenderboxAliases = {New SystemUserAlias With {.Alias = a.GondericiEtiket, .Type = 0, .SystemCreateDate = tarih, .Enabled = True}}}}
+            .ReceiverboxAliases = a.AliciEtiket.Split(" "c).Select(Function(e) New SystemUserAlias With {.Alias = e, .Type = 1, .SystemCreateDate = tarih, .Enabled = True}).ToArray(),
+            .SenderboxAliases = a.GondericiEtiket.Split(" "c).Select(Function(e) New SystemUserAlias With {.Alias = e, .Type = 0, .SystemCreateDate = tarih, .Enabled = True}).ToArray()}}
     End Function
 End Class

@@ -283,8 +283,8 @@ Public Class IrsaliyeServisi
         Dim r = Cevap(Of UserAliassesResponse)(True, "")
         r.Value = New UserAliasses With {
             .Definition = New SystemUserDefinition With {.CreateDateUtc = a.IlkKayitTarihi, .Identifier = a.VknTckn, .Title = a.Unvan, .Type = a.Tip, .SystemCreateDate = tarih},
-            .ReceiverboxAliases = {New SystemUserAlias With {.Alias = a.AliciEtiket}},
-            .SenderboxAliases = {New SystemUserAlias With {.Alias = a.GondericiEtiket}}}
+            .ReceiverboxAliases = a.AliciEtiket.Split(" "c).Select(Function(e) New SystemUserAlias With {.Alias = e}).ToArray(),
+            .SenderboxAliases = a.GondericiEtiket.Split(" "c).Select(Function(e) New SystemUserAlias With {.Alias = e}).ToArray()}
         Return r
     End Function
 End Class
