@@ -87,7 +87,8 @@ Public Class SFatura
             Dim Mis As New IResultIsl
             Dim MIsl As New ManageEIslemler(ObredexCommon.Islemler.Command, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod)
 
-            Dim faturaVergiNo As String
+            ' The buyer's tax number, or its national ID number when it has none.
+            Dim faturaVergiNo As String = If(Fatfis.FATFISVERHESNO <> "", Fatfis.FATFISVERHESNO, Fatfis.FATFISTCKIMLIKNO)
 
             ' Mis supplies the supplier party below. tut supplies the buyer's e-mail, phone and
             ' delivery mode.
@@ -194,7 +195,7 @@ Public Class SFatura
                             .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISCARUNVAN}},
                         .PartyIdentification = New SFaturaGartevia.PartyIdentificationType() {
                             New SFaturaGartevia.PartyIdentificationType With {
-                                .ID = New SFaturaGartevia.IDType With {.Value = If(Fatfis.FATFISVERHESNO <> "", Fatfis.FATFISVERHESNO, Fatfis.FATFISTCKIMLIKNO), .schemeID = If(Fatfis.FATFISVERHESNO <> "", "VKN", "TCKN")}}},
+                                .ID = New SFaturaGartevia.IDType With {.Value = faturaVergiNo, .schemeID = If(Fatfis.FATFISVERHESNO <> "", "VKN", "TCKN")}}},
                         .PostalAddress = New SFaturaGartevia.AddressType With {
                             .CityName = New SFaturaGartevia.CityNameType With {.Value = Fatfis.FATFISIL.ToString},
                             .StreetName = New SFaturaGartevia.StreetNameType With {.Value = Fatfis.FATFISADRES1.ToString},
@@ -272,7 +273,7 @@ Public Class SFatura
                 .EArchiveInvoiceInfo = arsivBil,
                 .LocalDocumentId = Fatfis.FATFISEVRAKNO1,
                 .Invoice = fatura1,
-                .TargetCustomer = New SFaturaGartevia.CustomerInfo With {.VknTckn = If(Fatfis.FATFISVERHESNO <> "", Fatfis.FATFISVERHESNO, Fatfis.FATFISTCKIMLIKNO)},
+                .TargetCustomer = New SFaturaGartevia.CustomerInfo With {.VknTckn = faturaVergiNo},
                 .Scenario = kontorfaturamu}
 
 

@@ -237,7 +237,6 @@ Public Class SIrsaliye
     ''' </summary>
     Private Function IrsaliyeKalemleriniOlustur(ByVal Irsfis As ModelIrsaliyeGrup.IRSFIS) As DespatchLineType()
         Try
-            Dim Isl As New ManageEIslemler(Command, MasterName, KulKod)
             ' The array gets Count slots and each line is stored at index IRSHARSIRANO - 1, not in
             ' loop order. So sequence numbers must run from 1 to Count, or an
             ' IndexOutOfRangeException is thrown. For example, three lines numbered 1, 2, 3 fill
