@@ -1,7 +1,6 @@
 Imports System
 Imports System.ComponentModel
 Imports System.Diagnostics
-Imports System.Windows.Forms
 Imports System.Xml.Serialization
 
 

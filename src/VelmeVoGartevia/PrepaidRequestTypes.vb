@@ -1,6 +1,3 @@
-Imports System.ServiceModel
-Imports System.ServiceModel.Description
-
 Namespace VelmeVoGartevia
 
     ''' <summary>
