@@ -87,11 +87,7 @@ Public Class Form1
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Although named for SimpleButton4, this handler runs on SimpleButton5's click, the button
-    ''' labelled "Fatfistoplam doldur". SimpleButton4 has no handler here.
-    ''' </summary>
-    Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton5.Click
+    Private Sub SimpleButton5_Click(sender As Object, e As EventArgs) Handles SimpleButton5.Click
         Try
             fat.GetKul("")
         Catch ex As Exception
