@@ -60,13 +60,13 @@ Public Class SFatura
     ''' </summary>
     Public Function FaturaGonder(FatFis As ModelFaturaGrup.FATFIS) As SFaturaGartevia.InvoiceIdentitiesResponse
         Try
-            Dim faturalar As SFaturaGartevia.InvoiceInfo
-            faturalar = FaturaOlustur(FatFis)
+            Dim fatura As SFaturaGartevia.InvoiceInfo
+            fatura = FaturaOlustur(FatFis)
 
-            Dim testinvoice(0) As SFaturaGartevia.InvoiceInfo
-            testinvoice(0) = faturalar
+            Dim faturalar(0) As SFaturaGartevia.InvoiceInfo
+            faturalar(0) = fatura
 
-            Dim yolla As SFaturaGartevia.InvoiceIdentitiesResponse = kullanici.SendInvoice(testinvoice)
+            Dim yolla As SFaturaGartevia.InvoiceIdentitiesResponse = kullanici.SendInvoice(faturalar)
 
 
             Return yolla
@@ -255,15 +255,15 @@ Public Class SFatura
                 eGonderim = SFaturaGartevia.InvoiceDeliveryType.Electronic
             End If
 
-            Dim kontorfaturamu As SFaturaGartevia.InvoiceScenarioChoosen
+            Dim senaryo As SFaturaGartevia.InvoiceScenarioChoosen
             ' 1 selects e-invoice and 2 e-archive. Every other value, including the 0 set by
             ' FaturaModelDoldur, falls to Automated.
             If Fatfis.FATFISEFATFLAG = 1 Then
-                kontorfaturamu = SFaturaGartevia.InvoiceScenarioChoosen.eInvoice
+                senaryo = SFaturaGartevia.InvoiceScenarioChoosen.eInvoice
             ElseIf Fatfis.FATFISEFATFLAG = 2 Then
-                kontorfaturamu = SFaturaGartevia.InvoiceScenarioChoosen.eArchive
+                senaryo = SFaturaGartevia.InvoiceScenarioChoosen.eArchive
             Else
-                kontorfaturamu = SFaturaGartevia.InvoiceScenarioChoosen.Automated
+                senaryo = SFaturaGartevia.InvoiceScenarioChoosen.Automated
             End If
 
             Dim arsivBil As New SFaturaGartevia.EArchiveInvoiceInformation With {.DeliveryType = eGonderim}
@@ -274,7 +274,7 @@ Public Class SFatura
                 .LocalDocumentId = Fatfis.FATFISEVRAKNO1,
                 .Invoice = fatura1,
                 .TargetCustomer = New SFaturaGartevia.CustomerInfo With {.VknTckn = faturaVergiNo},
-                .Scenario = kontorfaturamu}
+                .Scenario = senaryo}
 
 
         Catch ex As Exception
@@ -692,7 +692,7 @@ Public Class SFatura
         Try
 
             Dim numara() As String = {FaturaNo}
-            Dim deneme As New List(Of ModelFaturaGrup.FATFIS)
+            Dim dataGelen As New List(Of ModelFaturaGrup.FATFIS)
 
             Dim requestListe As New SFaturaGartevia.InboxInvoiceListQueryModel
 
@@ -767,7 +767,7 @@ Public Class SFatura
                 ' FATFISEVRAKNO1 takes the invoice number, which is used in local file names.
                 ' FATFISACIKLAMA1 takes the provider document ID, which DosyalariOlustur uses to
                 ' fetch the XML.
-                deneme.Add(New ModelFaturaGrup.FATFIS With {
+                dataGelen.Add(New ModelFaturaGrup.FATFIS With {
                     .FATFISEVRAKNO1 = request.Value.Items(a).InvoiceId,
                     .FATFISTAR = request.Value.Items(a).ExecutionDate,
                     .FATFISCARUNVAN = request.Value.Items(a).TargetTitle,
@@ -793,12 +793,12 @@ Public Class SFatura
                 ' until it finishes. It uses the same client instance as any later call on this
                 ' class. The direction is the literal 0, and DosyalariOlustur writes only when
                 ' that equals Yon.Gelen or Yon.Giden.
-                Dim BasDosya As New Threading.Thread(Sub() DosyalariOlustur(deneme, 0)) 'gelen kutusu dosyalari
+                Dim BasDosya As New Threading.Thread(Sub() DosyalariOlustur(dataGelen, 0)) 'gelen kutusu dosyalari
                 BasDosya.Start()
 
             End If
 
-            Return deneme
+            Return dataGelen
 
         Catch ex As Exception
             Throw ex
@@ -911,13 +911,13 @@ Public Class SFatura
     ''' </summary>
     Public Function FaturaHareketList(ettn As String) As ModelFaturaGrup.FATFIS
         Try
-            Dim Miplik As New ManageEIslemler(ObredexCommon.Islemler.Command, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod)
+            Dim MIsl As New ManageEIslemler(ObredexCommon.Islemler.Command, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod)
 
             Dim requestHareket As New SFaturaGartevia.InvoiceResponse
 
             requestHareket = kullanici.GetInboxInvoice(ettn)
 
-            Dim fathar As New ModelFaturaGrup.FATFIS
+            Dim fatmodel As New ModelFaturaGrup.FATFIS
             Dim hareket As New List(Of ModelFaturaGrup.FATHAR)
 
             ' With no lines, the header fields stay unset and an empty model is returned.
@@ -929,7 +929,7 @@ Public Class SFatura
                     ' TNU.
                     hareket.Add(New ModelFaturaGrup.FATHAR With {
                        .FATHARACIKLAMA = If(requestHareket.Value.Invoice.InvoiceLine(a).Note IsNot Nothing, requestHareket.Value.Invoice.InvoiceLine(a).Note(0).Value, ""),
-                       .FATHARSTKBRM = Miplik.BirimDonusum(requestHareket.Value.Invoice.InvoiceLine(a).InvoicedQuantity.unitCode, Enums.Eta.BirimTip.KodNo),
+                       .FATHARSTKBRM = MIsl.BirimDonusum(requestHareket.Value.Invoice.InvoiceLine(a).InvoicedQuantity.unitCode, Enums.Eta.BirimTip.KodNo),
                        .FATHARSTKCINS = requestHareket.Value.Invoice.InvoiceLine(a).Item.Name.Value,
                        .FATHARSTKKOD = If(requestHareket.Value.Invoice.InvoiceLine(a).Item.SellersItemIdentification IsNot Nothing, requestHareket.Value.Invoice.InvoiceLine(a).Item.SellersItemIdentification.ID.Value, ""),
                        .FATHARMIKTAR = requestHareket.Value.Invoice.InvoiceLine(a).InvoicedQuantity.Value,
@@ -941,22 +941,22 @@ Public Class SFatura
 
                 Next
 
-                fathar.FATFISEVRAKNO1 = requestHareket.Value.Invoice.ID.Value
+                fatmodel.FATFISEVRAKNO1 = requestHareket.Value.Invoice.ID.Value
                 ' On an incoming invoice the counterparty is the supplier, so its details fill the
                 ' party fields of the local model.
-                fathar.FATFISVERHESNO = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PartyIdentification(0).ID.Value
-                fathar.FATFISDOVKOD = requestHareket.Value.Invoice.DocumentCurrencyCode.Value
-                fathar.FATFISTAR = requestHareket.Value.Invoice.IssueDate.Value
-                fathar.FATFISCARUNVAN = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PartyName.Name.Value
-                fathar.FATFISADRES1 = If(requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.StreetName IsNot Nothing, requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.StreetName.Value, "")
-                fathar.FATFISULKE = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.Country.Name.Value
-                fathar.FATFISIL = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.CityName.Value
-                fathar.FATFISILCE = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.CitySubdivisionName.Value
-                fathar.FATHAREKET = hareket
+                fatmodel.FATFISVERHESNO = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PartyIdentification(0).ID.Value
+                fatmodel.FATFISDOVKOD = requestHareket.Value.Invoice.DocumentCurrencyCode.Value
+                fatmodel.FATFISTAR = requestHareket.Value.Invoice.IssueDate.Value
+                fatmodel.FATFISCARUNVAN = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PartyName.Name.Value
+                fatmodel.FATFISADRES1 = If(requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.StreetName IsNot Nothing, requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.StreetName.Value, "")
+                fatmodel.FATFISULKE = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.Country.Name.Value
+                fatmodel.FATFISIL = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.CityName.Value
+                fatmodel.FATFISILCE = requestHareket.Value.Invoice.AccountingSupplierParty.Party.PostalAddress.CitySubdivisionName.Value
+                fatmodel.FATHAREKET = hareket
 
             End If
 
-            Return fathar
+            Return fatmodel
 
         Catch ex As Exception
             Throw ex
@@ -1150,11 +1150,11 @@ Public Class SFatura
                     Dim ARSVerHesnO As String = FatfisVerHesNo
                     Dim ARSFATRefNo As String = FatFisEvrakNo
 
-                    Dim ESskaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESsyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
 
-                    If System.IO.File.Exists(ESskaynakdosyaYeri) = True Then
-                        System.IO.File.Move(ESskaynakdosyaYeri, ESsyeniDosyaYeri)
+                    If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
+                        System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
                     End If
                 End If
 
@@ -1168,11 +1168,11 @@ Public Class SFatura
                     Dim ARSVerHesnO As String = FatfisVerHesNo
                     Dim ARSFATRefNo As String = FatFisEvrakNo
 
-                    Dim ESskaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESsyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
 
-                    If System.IO.File.Exists(ESskaynakdosyaYeri) = True Then
-                        System.IO.File.Move(ESskaynakdosyaYeri, ESsyeniDosyaYeri)
+                    If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
+                        System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
                     End If
                 Else
                     Dim ARSVerHesnO As String
@@ -1181,11 +1181,11 @@ Public Class SFatura
                     ARSVerHesnO = FatfisVerHesNo
                     ARSFATRefNo = FatFisEvrakNo
 
-                    Dim ESskaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESsyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
 
-                    If System.IO.File.Exists(ESskaynakdosyaYeri) = True Then
-                        System.IO.File.Move(ESskaynakdosyaYeri, ESsyeniDosyaYeri)
+                    If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
+                        System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
                     End If
 
                 End If
