@@ -124,7 +124,6 @@ Public Class SFatura
             fatura1.DocumentCurrencyCode = New SFaturaGartevia.DocumentCurrencyCodeType With {.Value = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}
             fatura1.PricingCurrencyCode = New SFaturaGartevia.PricingCurrencyCodeType With {.Value = MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)}
 
-            Dim OzelAdres, OzelSirket As Boolean
             Dim adres1 As SFaturaGartevia.AddressType = Nothing
             Dim sirket1 As SFaturaGartevia.PartyTaxSchemeType = Nothing
 
@@ -153,19 +152,6 @@ Public Class SFatura
                                 .PostalAddress = adres1,
                                 .PartyTaxScheme = sirket1}}
 
-
-            Dim ahi5 As SFaturaGartevia.PersonType = Nothing
-            Dim ahi6 As SFaturaGartevia.PartyNameType = Nothing
-            Dim ahi4 As SFaturaGartevia.PartyIdentificationType = Nothing
-            Dim simdigrekli As Boolean = False
-
-            ahi6 = New SFaturaGartevia.PartyNameType With {
-                .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISCARUNVAN}
-            }
-
-            ahi4 = New SFaturaGartevia.PartyIdentificationType With {
-                .ID = New SFaturaGartevia.IDType With {.schemeID = "VKN", .Value = Fatfis.FATFISVERHESNO}
-            }
 
             ' For these two profiles the customer party is a fixed record with a constant name,
             ' tax number and address, not the buyer from the invoice.
@@ -210,7 +196,7 @@ Public Class SFatura
                             .PartyTaxScheme = New SFaturaGartevia.PartyTaxSchemeType With {
                             .TaxScheme = New SFaturaGartevia.TaxSchemeType With {
                             .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISVERDAIRE}}},
-                        .Person = ahi5}}
+                        .Person = Nothing}}
             End If
 
             fatura1.ID = New SFaturaGartevia.IDType With {.Value = Fatfis.FATFISEVRAKNO1}
@@ -1012,9 +998,6 @@ Public Class SFatura
             ' A Nothing value yields an empty list.
             If request.Value IsNot Nothing Then
 
-                Dim lablegonderici As String = ""
-                Dim lablealici As String = ""
-
                 ' Receiver and sender aliases are paired by index. A receiver alias with no sender
                 ' alias at its index gets an empty sender alias. One row is produced per receiver
                 ' alias.
@@ -1049,11 +1032,9 @@ Public Class SFatura
         Try
 
 
-            Dim numara() As String = {ettn}
-
             Dim result(0) As SFaturaGartevia.DocumentResponseInfo
             Dim elemen As New SFaturaGartevia.DocumentResponseInfo
-            elemen.InvoiceId = numara(0)
+            elemen.InvoiceId = ettn
             elemen.ResponseStatus = SFaturaGartevia.DocumentResponseStatus.Declined
             elemen.Reason = RedSebebi
             elemen.LineResponses = New SFaturaGartevia.LineResponseInfo() {
@@ -1063,9 +1044,8 @@ Public Class SFatura
 
 
             result(0) = elemen
-            Dim testinvoice() As SFaturaGartevia.DocumentResponseInfo = result
 
-            Dim sonuc As SFaturaGartevia.FlagResponse = kullanici.SendDocumentResponse(testinvoice)
+            Dim sonuc As SFaturaGartevia.FlagResponse = kullanici.SendDocumentResponse(result)
 
 
             Return sonuc
@@ -1077,13 +1057,11 @@ Public Class SFatura
 
     Public Function FaturaOnayla(ettn As String) As SFaturaGartevia.FlagResponse
         Try
-            Dim numara() As String = {ettn}
-
             Dim result() As SFaturaGartevia.DocumentResponseInfo =
                 {
                     New SFaturaGartevia.DocumentResponseInfo With
                     {
-                    .InvoiceId = numara(0),
+                    .InvoiceId = ettn,
                     .ResponseStatus = SFaturaGartevia.DocumentResponseStatus.Approved
                         }
                 }
@@ -1136,22 +1114,16 @@ Public Class SFatura
                 sonuc = kullanici.ChangeInvoiceArchiveStatus(numara, True, ArsivEkleCikar)
 
                 If ArsivEkleCikar = True Then
-                    Dim ARSVerHesnO As String = FatfisVerHesNo
-                    Dim ARSFATRefNo As String = FatFisEvrakNo
-
                     ' Folder parameters are joined without a separator, so each must end with one.
-                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
 
                     If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
                         System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
                     End If
                 Else
-                    Dim ARSVerHesnO As String = FatfisVerHesNo
-                    Dim ARSFATRefNo As String = FatFisEvrakNo
-
-                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenArsiv + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGelenIndirilen + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
 
                     If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
                         System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
@@ -1165,24 +1137,15 @@ Public Class SFatura
                 sonuc = kullanici.ChangeInvoiceArchiveStatus(numara, False, ArsivEkleCikar)
 
                 If ArsivEkleCikar = True Then
-                    Dim ARSVerHesnO As String = FatfisVerHesNo
-                    Dim ARSFATRefNo As String = FatFisEvrakNo
-
-                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
 
                     If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
                         System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
                     End If
                 Else
-                    Dim ARSVerHesnO As String
-                    Dim ARSFATRefNo As String
-
-                    ARSVerHesnO = FatfisVerHesNo
-                    ARSFATRefNo = FatFisEvrakNo
-
-                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
-                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + ARSVerHesnO + "_" + ARSFATRefNo + ".xml"
+                    Dim ESkaynakdosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenArsiv + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
+                    Dim ESyeniDosyaYeri As String = ObredexCommon.Obredex.Params.ParamList.EFatura.GGidenIndirilen + FatfisVerHesNo + "_" + FatFisEvrakNo + ".xml"
 
                     If System.IO.File.Exists(ESkaynakdosyaYeri) = True Then
                         System.IO.File.Move(ESkaynakdosyaYeri, ESyeniDosyaYeri)
