@@ -226,7 +226,7 @@ Public Class SFatura
             ' and then the code. SayiOkunusu takes a Long, so the fraction of the total is dropped
             ' and not spelled out.
             fatura1.Note = New SFaturaGartevia.NoteType() {
-                New SFaturaGartevia.NoteType With {.Value = "Yalnız #" + SayiOkunusu(Fix(CDec(Fatfis.FATFISGENTOPLAM))).ToString + "#" + MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)},
+                New SFaturaGartevia.NoteType With {.Value = "Yalnız #" + SayiOkunusu(Fix(CDec(Fatfis.FATFISGENTOPLAM))) + "#" + MIsl.DovizDonusum(Fatfis.FATFISDOVKOD, Enums.Eta.BirimTip.TNU)},
                 New SFaturaGartevia.NoteType With {.Value = Fatfis.FATFISACIKLAMA2},
                 New SFaturaGartevia.NoteType With {.Value = Fatfis.FATFISACIKLAMA3}}
 
@@ -694,10 +694,10 @@ Public Class SFatura
             Else
                 requestListe.ExecutionEndDate = BitTar
             End If
-            If TcknVkn.ToString.Trim <> "" Then
+            If TcknVkn.Trim <> "" Then
                 requestListe.TargetTcknVkn = TcknVkn
             End If
-            If Unvan.ToString.Trim <> "" Then
+            If Unvan.Trim <> "" Then
                 requestListe.TargetTitle = Unvan
             End If
             ' 9999 means no status filter.
@@ -777,9 +777,8 @@ Public Class SFatura
                 ' Downloads run on a separate thread, so the list returns at once and files may
                 ' not exist yet. A new Thread is a foreground thread, so the process does not exit
                 ' until it finishes. It uses the same client instance as any later call on this
-                ' class. The direction is the literal 0, and DosyalariOlustur writes only when
-                ' that equals Yon.Gelen or Yon.Giden.
-                Dim BasDosya As New Threading.Thread(Sub() DosyalariOlustur(dataGelen, 0)) 'gelen kutusu dosyalari
+                ' class.
+                Dim BasDosya As New Threading.Thread(Sub() DosyalariOlustur(dataGelen, ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen)) 'gelen kutusu dosyalari
                 BasDosya.Start()
 
             End If
@@ -809,10 +808,10 @@ Public Class SFatura
             Else
                 requestListe.ExecutionEndDate = BitTar
             End If
-            If TcknVkn.ToString.Trim <> "" Then
+            If TcknVkn.Trim <> "" Then
                 requestListe.TargetTcknVkn = TcknVkn
             End If
-            If Unvan.ToString.Trim <> "" Then
+            If Unvan.Trim <> "" Then
                 requestListe.TargetTitle = Unvan
             End If
             requestListe.SortColumn = SFaturaGartevia.InvoiceListSortingColumn.CreateDate
@@ -858,7 +857,7 @@ Public Class SFatura
                         onay = con.EnumToDescriptionStr(ObredexEntegratorCommon.Obredex.Ent.Common.Enums.FaturaDurumGartevia.Hata)
                     End If
 
-                    ' Scenario 0 is labelled "E-Fatura" and any other value "E-Arşiv". The label
+                    ' The eInvoice scenario is labelled "E-Fatura" and any other "E-Arşiv". The label
                     ' is stored in FATFISOZKOD3.
                     dataGiden.Add(New ModelFaturaGrup.FATFIS With {
                         .FATFISEVRAKNO1 = request.Value.Items(a).InvoiceId,
@@ -871,7 +870,7 @@ Public Class SFatura
                         .FATFISONAYKOD = CType(request.Value.Items(a).Status, Integer),
                         .FATFISONAYNOT = onay,
                         .FATFISACIKLAMA1 = request.Value.Items(a).DocumentId,
-                        .FATFISOZKOD3 = If(CType(request.Value.Items(a).Scenario, Integer) = 0, "E-Fatura", "E-Arşiv")
+                        .FATFISOZKOD3 = If(request.Value.Items(a).Scenario = SFaturaGartevia.InvoiceScenarioType.eInvoice, "E-Fatura", "E-Arşiv")
                     })
 
                 Next
@@ -1009,8 +1008,8 @@ Public Class SFatura
                             .KULFLAG = True,
                             .KULILKKAYITTAR = request.Value.Definition.CreateDateUtc,
                             .KULVKN = request.Value.Definition.Identifier,
-                            .KULALICIURN = request.Value.ReceiverboxAliases(a).Alias.ToString.Trim,
-                            .KULGONDERICIURN = If(a < request.Value.SenderboxAliases.Count, request.Value.SenderboxAliases(a).Alias.ToString.Trim, ""),
+                            .KULALICIURN = request.Value.ReceiverboxAliases(a).Alias.Trim,
+                            .KULGONDERICIURN = If(a < request.Value.SenderboxAliases.Count, request.Value.SenderboxAliases(a).Alias.Trim, ""),
                             .KULSISTEMKAYITTAR = request.Value.Definition.SystemCreateDate,
                             .KULUNVAN = request.Value.Definition.Title,
                             .KULTIPI = request.Value.Definition.Type
