@@ -743,8 +743,6 @@ Public Class SIrsaliye
             ' A user unknown to the provider returns Nothing as its value, and the method then
             ' returns an empty list.
             If result.Value IsNot Nothing Then
-                Dim urn As String = ""
-                Dim gurn As String = ""
                 ' Sender aliases are read with the same index as receiver aliases. A receiver alias
                 ' with no sender alias at its index gets an empty sender alias.
                 For i = 0 To result.Value.ReceiverboxAliases.Count - 1
@@ -809,10 +807,9 @@ Public Class SIrsaliye
     Public Function IrsaliyeCevapSorgula(ByVal ettn As String) As ModelIrsaliyeGrup.IRSFIS
         Try
             Dim Isl As New ManageEIslemler(Command, MasterName, KulKod)
-            Dim Service As DespatchIntegrationClient = kullanici
             Dim Model As New OutboxDespatchListQueryModel()
             Model.DespatchIds = New String() {ettn}
-            Dim result As OutboxDespatchListResponse = Service.GetOutboxDespatchList(Model)
+            Dim result As OutboxDespatchListResponse = kullanici.GetOutboxDespatchList(Model)
             Dim hrktl As New List(Of ModelIrsaliyeGrup.IRSHAR)
             Dim irsl As New ModelIrsaliyeGrup.IRSFIS
             ' If the query fails, IRSHAREKET is never assigned on the returned model.
