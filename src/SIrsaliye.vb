@@ -99,8 +99,6 @@ Public Class SIrsaliye
             ' The three description fields are joined with single spaces even when they are empty.
             ' For example, "A", "" and "C" give "A  C".
             DespatchAdvice.Note = {New NoteType() With {.Value = IrsFis.IRSFISACIKLAMA1 + " " + IrsFis.IRSFISACIKLAMA2 + " " + IrsFis.IRSFISACIKLAMA3}}
-            ' LineCountNumeric is the number of movements, while the DespatchLine array below has
-            ' one more slot.
             DespatchAdvice.LineCountNumeric = New LineCountNumericType() With {.Value = IrsFis.IRSHAREKET.Count}
             Dim Shipment As New ShipmentType
             Dim GoodsItem As New GoodsItemType
@@ -478,7 +476,7 @@ Public Class SIrsaliye
                     IrsDetaylar.IRSFISOTVFLAG = CInt(tablo.Rows(k)("IRSFISOTVFLAG").ToString)
                     ' The time is kept as "HH:mm" text, for example 14:05. If con.DateToSting
                     ' gives an empty result, the field is "".
-                    IrsDetaylar.IRSFISSAAT = CType(If(con.DateToSting(tablo.Rows(k)("IRSFISSAAT")) <> "", CDate(tablo.Rows(k)("IRSFISSAAT").ToString).ToString("HH:mm"), ""), String)
+                    IrsDetaylar.IRSFISSAAT = If(con.DateToSting(tablo.Rows(k)("IRSFISSAAT")) <> "", CDate(tablo.Rows(k)("IRSFISSAAT").ToString).ToString("HH:mm"), "")
                     IrsDetaylar.IRSFISSATINDTOP = CType(tablo.Rows(k)("IRSFISSATINDTOP"), Decimal).ToString("n2")
                     IrsDetaylar.IRSFISMALTOP = CType(tablo.Rows(k)("IRSFISMALTOP"), Decimal).ToString("n2")
                     IrsDetaylar.IRSFISONAYTAR = CDate(tablo.Rows(k)("IRSFISONAYTAR").ToString)
@@ -579,7 +577,7 @@ Public Class SIrsaliye
                 ' DosyalariOlustur reads it back from this field to download each document, so the
                 ' mapping must stay as it is.
                 List.Add(New ModelIrsaliyeGrup.IRSFIS With {.IRSFISEVRAKNO1 = elm.DespatchNumber, .IRSFISACIKLAMA1 = elm.DespatchId,
-                         .IRSFISTAR = [elm].IssueDate, .IRSFISCARUNVAN = elm.TargetTitle, .IRSFISVERHESNO = [elm].TargetTcknVkn, .IRSFISONAYKOD = elm.StatusEnum, .IRSFISONAYNOT = dur})
+                         .IRSFISTAR = elm.IssueDate, .IRSFISCARUNVAN = elm.TargetTitle, .IRSFISVERHESNO = elm.TargetTcknVkn, .IRSFISONAYKOD = elm.StatusEnum, .IRSFISONAYNOT = dur})
             Next
             If Not Arsiv Then
                 ' The download runs on its own thread and gets the same List instance this method
@@ -647,7 +645,7 @@ Public Class SIrsaliye
                     dur = con.EnumToDescriptionStr(IrsaliyeDurumGartevia.Hatali)
                 End If
                 List.Add(New ModelIrsaliyeGrup.IRSFIS With {.IRSFISEVRAKNO1 = elm.DespatchNumber, .IRSFISACIKLAMA1 = elm.DespatchId,
-                         .IRSFISTAR = [elm].ActualDespatchDate, .IRSFISCARUNVAN = elm.TargetTitle, .IRSFISVERHESNO = [elm].TargetTcknVkn, .IRSFISONAYKOD = elm.StatusEnum, .IRSFISONAYNOT = dur})
+                         .IRSFISTAR = elm.ActualDespatchDate, .IRSFISCARUNVAN = elm.TargetTitle, .IRSFISVERHESNO = elm.TargetTcknVkn, .IRSFISONAYKOD = elm.StatusEnum, .IRSFISONAYNOT = dur})
             Next
             If Not Arsiv Then
                 Dim th As New Threading.Thread(Sub() DosyalariOlustur(List, Yon.Giden))
@@ -749,8 +747,8 @@ Public Class SIrsaliye
                     List.Add(New KullaniciGartevia With {.KULFLAG = True,
                                                        .KULILKKAYITTAR = result.Value.Definition.CreateDateUtc,
                                                        .KULVKN = result.Value.Definition.Identifier,
-                                                       .KULALICIURN = result.Value.ReceiverboxAliases(i).Alias.ToString.Trim,
-                                                       .KULGONDERICIURN = If(i < result.Value.SenderboxAliases.Count, result.Value.SenderboxAliases(i).Alias.ToString.Trim, ""),
+                                                       .KULALICIURN = result.Value.ReceiverboxAliases(i).Alias.Trim,
+                                                       .KULGONDERICIURN = If(i < result.Value.SenderboxAliases.Count, result.Value.SenderboxAliases(i).Alias.Trim, ""),
                                                        .KULSISTEMKAYITTAR = result.Value.Definition.SystemCreateDate,
                                                        .KULUNVAN = result.Value.Definition.Title,
                                                        .KULTIPI = result.Value.Definition.Type})
