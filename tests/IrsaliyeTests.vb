@@ -44,7 +44,7 @@ Public Class IrsaliyeTests
         For Each fis In s.IrsaliyeModelDoldur(New List(Of Integer) From {4001, 4002})
             Assert.True(s.IrsaliyeGonder(fis).IsSucceded)
         Next
-        Dim belge = Ubl(s, tam), belge2 = Ubl(s, eksik)
+        Dim belge = Ubl(s, tam), eksikBelge = Ubl(s, eksik)
 
         Assert.Equal(tam, Deger(belge, "ID"))
         Assert.Equal({"1234567890", "VKN", "BELREZO TEST A.Ş."}, Taraf(belge, "DespatchSupplierParty"))
@@ -63,9 +63,9 @@ Public Class IrsaliyeTests
         Assert.Equal({"STK-1", "STK-2"}, kalemler.Select(Function(k) Deger(k, "Item", "SellersItemIdentification", "ID")))
         Assert.Equal({40D, 250D}, kalemler.Select(Function(k) CDec(Val(Deger(k, "DeliveredQuantity")))))
         Assert.Equal({"KGM", "C62"}, kalemler.Select(Function(k) CStr(Yol(k, "DeliveredQuantity").Attribute("unitCode"))))
-        Assert.Null(Yol(belge2, "Shipment", "ShipmentStage"))
-        Assert.Null(Yol(belge2, "Shipment", "Delivery", "CarrierParty"))
-        Assert.Equal("Ankara", Deger(belge2, "Shipment", "Delivery", "DeliveryAddress", "CityName"))
+        Assert.Null(Yol(eksikBelge, "Shipment", "ShipmentStage"))
+        Assert.Null(Yol(eksikBelge, "Shipment", "Delivery", "CarrierParty"))
+        Assert.Equal("Ankara", Deger(eksikBelge, "Shipment", "Delivery", "DeliveryAddress", "CityName"))
     End Sub
 
     <Fact>

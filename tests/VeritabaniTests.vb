@@ -56,14 +56,14 @@ Public Class VeritabaniTests
         Veri.Ekle("IRSFISTOPLAM", "IRSFISREFNO", 3101, "SURUCUADI", "Ahmet", "TASUNVAN", "NAKLİYAT A.Ş.", "ARACPLAKA", "06ABC123", "ADRFATIL", "Ankara")
         Dim komut = ObredexCommon.Islemler.Command
 
-        Dim isletme = New ManageEIslemler(komut, "MASTER", "ADMIN").SelectIsletmeBilgileri()
-        Dim fatToplam = New ManageFatura(komut, "MASTER", "ADMIN").SelectFatFisToplam(2101)
-        Dim irsToplam = New ManageIrsaliye(komut, "MASTER", "ADMIN", 1).SelectIrsFisToplam(3101)
+        Dim isletme = New ManageEIslemler(komut, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod).SelectIsletmeBilgileri()
+        Dim fatToplam = New ManageFatura(komut, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod).SelectFatFisToplam(2101)
+        Dim irsToplam = New ManageIrsaliye(komut, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod, ObredexCommon.Islemler.KulSevNo).SelectIrsFisToplam(3101)
 
         Assert.Equal(("BELREZO TEST A.Ş.", "1234567890", "İstanbul"), (isletme.Unvan, isletme.VergiDairesiHesapNo, isletme.Sehir))
         Assert.Equal(("a@b.example", "0312", "2"), (fatToplam.Eposta, fatToplam.AdrFatTelefon, fatToplam.EGonderimSekli))
         Assert.Equal(("Ahmet", "NAKLİYAT A.Ş.", "06ABC123", "Ankara"), (irsToplam.SurucuAdi, irsToplam.TasUnvan, irsToplam.AracPlaka, irsToplam.AdrFatIl))
-        Assert.Null(New ManageFatura(komut, "MASTER", "ADMIN").SelectFatFisToplam(2199).Eposta)
+        Assert.Null(New ManageFatura(komut, ObredexCommon.Islemler.MasterName, ObredexCommon.Islemler.KulKod).SelectFatFisToplam(2199).Eposta)
     End Sub
 
     <Fact>
