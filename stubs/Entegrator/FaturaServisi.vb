@@ -94,7 +94,7 @@ Public Class FaturaServisi
             .Ettn = Metin(x, "UUID"),
             .LocalDocumentId = bilgi.LocalDocumentId,
             .Gonderen = h,
-            .SaticiVkn = If(Metin(x, "AccountingSupplierParty", "Party", "PartyIdentification", "ID"), ""),
+            .SaticiVkn = Metin(x, "AccountingSupplierParty", "Party", "PartyIdentification", "ID"),
             .SaticiUnvan = Metin(x, "AccountingSupplierParty", "Party", "PartyName", "Name"),
             .AliciVkn = vkn,
             .AliciUnvan = Metin(x, "AccountingCustomerParty", "Party", "PartyName", "Name"),

@@ -18,7 +18,7 @@ Public Class IrsaliyeServisi
         Return D.Irsaliyeler.Where(Function(f) f.AliciVkn = h.VknTckn)
     End Function
 
-    ''' <summary>Sets the answer's IsSucceded and, where the response type carries one, its Message; the message is also logged.</summary>
+    ''' <summary>Sets the answer's IsSucceded and, where the response type carries one, its Message; a refusal's message is also logged.</summary>
     Shared Function Cevap(Of T As {Response, New})(basarili As Boolean, mesaj As String) As T
         Dim r As New T With {.IsSucceded = basarili}
         Dim p = GetType(T).GetProperty("Message")
