@@ -3,7 +3,7 @@ Imports ObredexCommon.Obredex.Params
 Imports ObredexEntegratorCommon.Obredex.Ent.Common.Enums
 
 ''' <summary>
-''' The e-invoice jobs, through SFatura as Form1 and its callers use it, against the SQL Server and
+''' The e-invoice operations, through SFatura as Form1 and its callers use it, against the SQL Server and
 ''' integrator stand-ins. The program's account is "belrezo" (VKN 1234567890); "karsi" (VKN
 ''' 9876543210) is the second registered user.
 ''' </summary>

@@ -7,7 +7,7 @@ Imports ObredexCommon.Obredex.Params.ParamList
 Imports ObredexEntegratorCommon.Obredex.Ent.Common.Enums
 
 ''' <summary>
-''' The e-despatch jobs of SIrsaliye against the integrator stand-in, on despatches the tests write
+''' The e-despatch operations of SIrsaliye against the integrator stand-in, on despatches the tests write
 ''' into the database stand-in. "belrezo" (1234567890) is the program's account, "karsi"
 ''' (9876543210) the other party. Each test gets fresh download folders, and a non-archive listing
 ''' counts as done only when every listed file is written there.
