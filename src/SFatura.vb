@@ -195,8 +195,7 @@ Public Class SFatura
                             .WebsiteURI = New SFaturaGartevia.WebsiteURIType With {.Value = ""},
                             .PartyTaxScheme = New SFaturaGartevia.PartyTaxSchemeType With {
                             .TaxScheme = New SFaturaGartevia.TaxSchemeType With {
-                            .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISVERDAIRE}}},
-                        .Person = Nothing}}
+                            .Name = New SFaturaGartevia.NameType1 With {.Value = Fatfis.FATFISVERDAIRE}}}}}
             End If
 
             fatura1.ID = New SFaturaGartevia.IDType With {.Value = Fatfis.FATFISEVRAKNO1}
