@@ -4,10 +4,17 @@
 set -e
 dir="${BELREZO_CERT_DIR:-$HOME/.belrezo-cert}"
 mkdir -p "$dir"
-if [ ! -f "$dir/localhost.crt" ]; then
+# Mono's listener reads the key's parts at fixed widths and gets no key where the private exponent
+# is shorter than 256 bytes as DER, or exponent1, exponent2 or the coefficient shorter than 128:
+# such a key is made anew.
+kort() {
+  openssl rsa -in "$dir/localhost.key" -traditional -outform DER 2>/dev/null | openssl asn1parse -inform DER |
+    awk '/INTEGER/ { n++; sub(/.*l= */, ""); if ((n == 4 && $1 < 256) || (n >= 7 && $1 < 128)) k = 1 } END { exit !k }'
+}
+while [ ! -f "$dir/localhost.crt" ] || kort; do
   openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=localhost" \
     -addext "subjectAltName=DNS:localhost" -keyout "$dir/localhost.key" -out "$dir/localhost.crt" 2>/dev/null
-fi
+done
 if ! cmp -s "$dir/localhost.crt" /usr/local/share/ca-certificates/belrezo-localhost.crt; then
   cp "$dir/localhost.crt" /usr/local/share/ca-certificates/belrezo-localhost.crt
   update-ca-certificates >/dev/null 2>&1 || true
