@@ -47,12 +47,8 @@ Public Class FaturaServisi
     Function Denetle(h As Hesap, bilgi As InvoiceInfo) As String
         If bilgi Is Nothing OrElse bilgi.Invoice Is Nothing Then Return "the invoice is missing."
         Dim x = XElement.Parse(Yaz(bilgi.Invoice))
-        Dim satirlar = Hepsi(x, "InvoiceLine").Count
-        If satirlar = 0 Then Return "the invoice has no InvoiceLine."
-        Dim sayim = Metin(x, "LineCountNumeric")
-        If sayim <> "" AndAlso Sayi(x, "LineCountNumeric") <> satirlar Then
-            Return "LineCountNumeric (" & sayim & ") differs from the number of InvoiceLine elements (" & satirlar & ")."
-        End If
+        Dim hata = SatirHatasi(x, "InvoiceLine", "invoice")
+        If hata IsNot Nothing Then Return hata
         Dim vkn = MusteriVkn(bilgi, x)
         If vkn = "" Then Return "the customer's VKN/TCKN is missing."
         If Not vkn.All(AddressOf Char.IsDigit) OrElse (vkn.Length <> 10 AndAlso vkn.Length <> 11) Then

@@ -40,12 +40,8 @@ Public Class IrsaliyeServisi
     Function Denetle(bilgi As DespatchInfo) As String
         If bilgi Is Nothing OrElse bilgi.DespatchAdvice Is Nothing Then Return "the despatch advice is missing."
         Dim x = XElement.Parse(Yaz(bilgi.DespatchAdvice))
-        Dim satirlar = Hepsi(x, "DespatchLine").Count
-        If satirlar = 0 Then Return "the despatch has no DespatchLine."
-        Dim sayim = Metin(x, "LineCountNumeric")
-        If sayim <> "" AndAlso Sayi(x, "LineCountNumeric") <> satirlar Then
-            Return "LineCountNumeric (" & sayim & ") differs from the number of DespatchLine elements (" & satirlar & ")."
-        End If
+        Dim hata = SatirHatasi(x, "DespatchLine", "despatch")
+        If hata IsNot Nothing Then Return hata
         If Tarih(x, "IssueDate") Is Nothing Then Return "IssueDate is missing."
         If Bul(x, "Shipment") Is Nothing Then Return "the Shipment is missing."
         Dim vkn = Metin(x, "DeliveryCustomerParty", "Party", "PartyIdentification", "ID")

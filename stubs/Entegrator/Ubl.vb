@@ -70,4 +70,16 @@ Public Module Ubl
     Public Function Hepsi(e As XElement, ad As String) As List(Of XElement)
         Return e.Elements().Where(Function(x) x.Name.LocalName = ad).ToList()
     End Function
+
+    ''' <summary>Why a document's lines are refused: it has no satir element, or its LineCountNumeric
+    ''' differs from their number. Nothing where they are in order.</summary>
+    Public Function SatirHatasi(x As XElement, satir As String, belge As String) As String
+        Dim satirlar = Hepsi(x, satir).Count
+        If satirlar = 0 Then Return "the " & belge & " has no " & satir & "."
+        Dim sayim = Metin(x, "LineCountNumeric")
+        If sayim <> "" AndAlso Sayi(x, "LineCountNumeric") <> satirlar Then
+            Return "LineCountNumeric (" & sayim & ") differs from the number of " & satir & " elements (" & satirlar & ")."
+        End If
+        Return Nothing
+    End Function
 End Module
